@@ -30,6 +30,16 @@ Public Class Form1
 
     End Sub
 
+    Private Sub Do_Install()
+        installobj.instloc = instloc
+        installobj.DBCONSTRING = dbconstring
+        installobj.REPORTDBCONSTRING = reportdbconstring
+        Dim installthread As New Threading.Thread(AddressOf installobj.startinstall)
+        installthread.IsBackground = True
+        installthread.Start()
+        Timer1.Start()
+    End Sub
+
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         lbl_status.Text = installobj.status
         ProgressBar1.Value = installobj.Progress
