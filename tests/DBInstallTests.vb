@@ -4,6 +4,9 @@ Public Class DBInstallTests
     ''' <summary>Runs Form1 as the program does and waits until it closes itself.</summary>
     Private Shared Function RunForm() As Form1
         Dialogs.Watch()
+        Dialogs.Captions.Clear()
+        ' A new start of the program has no pooled connections.
+        SqlClient.SqlConnection.ClearAllPools()
         Dim form As Form1 = Nothing
         Dim ui As New Threading.Thread(Sub()
                                            form = New Form1
@@ -14,6 +17,26 @@ Public Class DBInstallTests
         Assert.True(ui.Join(TimeSpan.FromMinutes(2)), "Form1 did not close itself")
         Return form
     End Function
+
+    <Fact>
+    Public Sub AttachesBothDatabasesAndLogins_ThenFindsThem()
+        Microsoft.Win32.Registry.SetValue(SqlServer.Key, "DBCONSTRING", SqlServer.ConnectionString("AMDBv3"))
+        Microsoft.Win32.Registry.SetValue(SqlServer.Key, "REPORTDBCONSTRING", SqlServer.ConnectionString("AMDBv3REPORTING"))
+        Using server As New SqlServer
+            Dim form = RunForm()
+            Assert.Equal(11, form.installobj.Progress)
+            Assert.Equal(2, SqlServer.Execute("master", "SELECT name FROM databases").Rows.Count)
+            Dim members = SqlServer.Execute("master", "SELECT login FROM srvrolemembers WHERE role = 'sysadmin' ORDER BY login").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)))
+            Assert.Equal({"BUILTIN\Administrators", "BUILTIN\Users", "NT AUTHORITY\Authenticated Users"}, members)
+            ' The default connection string reads the attached tables.
+            Assert.Equal(0, SqlServer.Execute("AMDBv3", "SELECT * FROM JOBS_SCHEDULED").Rows.Count)
+            Assert.Equal(4, SqlServer.Execute("AMDBv3REPORTING", "SELECT * FROM dbo._ACTIONS").Columns.Count)
+
+            form = RunForm()
+            Assert.Equal(1, form.installobj.Progress)
+            Assert.Equal(2, SqlServer.Execute("master", "SELECT name FROM databases").Rows.Count)
+        End Using
+    End Sub
 
     <Fact>
     Public Sub NoSqlExpress_WarnsAndCloses()
