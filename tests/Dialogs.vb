@@ -5,6 +5,31 @@ Public Class Dialogs
     Public Shared ReadOnly Captions As New List(Of String)
     Private Shared watcher As Threading.Thread
 
+    ''' <summary>Runs a window on its own thread, acts on it there, and waits until done says so.</summary>
+    Public Shared Function Run(Of T As Form)(ByVal create As Func(Of T), ByVal act As Action(Of T), ByVal done As Func(Of T, Boolean)) As T
+        Watch()
+        Captions.Clear()
+        ' A new start of the program has no pooled connections.
+        SqlClient.SqlConnection.ClearAllPools()
+        Dim form As T = Nothing
+        Dim ui As New Threading.Thread(Sub()
+                                           form = create()
+                                           AddHandler form.Shown, Sub() act(form)
+                                           Application.Run(form)
+                                       End Sub)
+        ui.SetApartmentState(Threading.ApartmentState.STA)
+        ui.Start()
+        Dim until As Date = Date.Now.AddMinutes(1)
+        Do Until form IsNot Nothing AndAlso form.IsHandleCreated AndAlso done(form)
+            If Date.Now > until Then Assert.True(False, "the window did not finish; boxes: " & String.Join("|", Captions))
+            Threading.Thread.Sleep(200)
+        Loop
+        Threading.Thread.Sleep(500)
+        form.Invoke(Sub() form.Close())
+        ui.Join()
+        Return form
+    End Function
+
     Public Shared Sub Watch()
         If watcher IsNot Nothing Then Return
         watcher = New Threading.Thread(AddressOf CloseBoxes)

@@ -17,7 +17,7 @@ Public Class SqlServer
         Run("--make-mdf " & Quote(IO.Path.Combine(schema, "AMDBv3Reporting.sql")) & " " & Quote(IO.Path.Combine(InstallFolder, "AMDBv3Reporting.mdf")))
         Microsoft.Win32.Registry.SetValue(Key, "INSTLOC", InstallFolder)
         process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("mono", Quote(Exe) & " --data " & Quote(IO.Path.Combine(Folder, "data"))) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        process.StandardOutput.ReadLine()
+        Assert.StartsWith("SQLEXPRESS stand-in listening", process.StandardOutput.ReadLine())
         If attach Then
             Execute("master", "EXEC sp_attach_db @dbname = N'AMDBv3', @filename1 = N'" & InstallFolder & "/AMDBv3.mdf'")
             Execute("master", "EXEC sp_attach_db @dbname = N'AMDBv3REPORTING', @filename1 = N'" & InstallFolder & "/AMDBv3Reporting.mdf'")

@@ -230,6 +230,12 @@ Partial Public Class AMDBv3DataSet
                 Me.tableSETTINGS.InitVars
             End If
         End If
+        Me.tableJOBEXTINST = CType(MyBase.Tables("JOBEXTINST"),JOBEXTINSTDataTable)
+        If (initTable = true) Then
+            If (Not (Me.tableJOBEXTINST) Is Nothing) Then
+                Me.tableJOBEXTINST.InitVars
+            End If
+        End If
     End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -246,6 +252,8 @@ Partial Public Class AMDBv3DataSet
         MyBase.Tables.Add(Me.tableJOBS_SCHEDULED)
         Me.tableSETTINGS = New SETTINGSDataTable()
         MyBase.Tables.Add(Me.tableSETTINGS)
+        Me.tableJOBEXTINST = New JOBEXTINSTDataTable()
+        MyBase.Tables.Add(Me.tableJOBEXTINST)
     End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -217,8 +217,7 @@ Public Class MigrateClass
         Dim objShell As System.Object
         Dim shellType As System.Type
 
-        shellType = Type.GetTypeFromProgID("Shell.Application")
-        objShell = Activator.CreateInstance(shellType)
+        objShell = CreateObject("Shell.Application")
         sc = objShell.NameSpace(IO.Path.GetDirectoryName(shortcut))
         shelllink = sc.Items().Item(IO.Path.GetFileName(shortcut))
         shortcutfile = CType(shelllink.GetLink, Shell32.ShellLinkObject)
@@ -247,8 +246,8 @@ Public Class MigrateClass
     End Function
 
     Public Function GetShell32NameSpaceFolder(ByVal folder As Object) As Shell32.Folder
-        Dim shellAppType As Type = Type.GetTypeFromProgID("Shell.Application")
-        Dim shellInstance As Object = Activator.CreateInstance(shellAppType)
+        Dim shellInstance As Object = CreateObject("Shell.Application")
+        Dim shellAppType As Type = shellInstance.GetType
         Return CType(shellAppType.InvokeMember("NameSpace", Reflection.BindingFlags.InvokeMethod, Nothing, shellInstance, New Object() {folder}), Shell32.Folder)
     End Function
 
