@@ -215,7 +215,6 @@ Public Class MigrateClass
         Dim shelllink As Shell32.FolderItem
         Dim shortcutfile As Shell32.ShellLinkObject
         Dim objShell As System.Object
-        Dim shellType As System.Type
 
         objShell = CreateObject("Shell.Application")
         sc = objShell.NameSpace(IO.Path.GetDirectoryName(shortcut))
