@@ -3,19 +3,7 @@ Imports DBInstall
 Public Class DBInstallTests
     ''' <summary>Runs Form1 as the program does and waits until it closes itself.</summary>
     Private Shared Function RunForm() As Form1
-        Dialogs.Watch()
-        Dialogs.Captions.Clear()
-        ' A new start of the program has no pooled connections.
-        SqlClient.SqlConnection.ClearAllPools()
-        Dim form As Form1 = Nothing
-        Dim ui As New Threading.Thread(Sub()
-                                           form = New Form1
-                                           Application.Run(form)
-                                       End Sub)
-        ui.SetApartmentState(Threading.ApartmentState.STA)
-        ui.Start()
-        Assert.True(ui.Join(TimeSpan.FromMinutes(2)), "Form1 did not close itself")
-        Return form
+        Return Dialogs.Run(Function() New Form1, minutes:=2)
     End Function
 
     <Fact>

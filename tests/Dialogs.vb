@@ -5,8 +5,11 @@ Public Class Dialogs
     Public Shared ReadOnly Captions As New List(Of String)
     Private Shared watcher As Threading.Thread
 
-    ''' <summary>Runs a window on its own thread, acts on it there, and waits until done says so.</summary>
-    Public Shared Function Run(Of T As Form)(ByVal create As Func(Of T), ByVal act As Action(Of T), ByVal done As Func(Of T, Boolean)) As T
+    ''' <summary>
+    ''' Runs a window on its own thread, acts on it there, and closes it once done says so; with no
+    ''' done, waits until the window closes itself.
+    ''' </summary>
+    Public Shared Function Run(Of T As Form)(ByVal create As Func(Of T), Optional ByVal act As Action(Of T) = Nothing, Optional ByVal done As Func(Of T, Boolean) = Nothing, Optional ByVal minutes As Integer = 1) As T
         Watch()
         Captions.Clear()
         ' A new start of the program has no pooled connections.
@@ -14,19 +17,21 @@ Public Class Dialogs
         Dim form As T = Nothing
         Dim ui As New Threading.Thread(Sub()
                                            form = create()
-                                           AddHandler form.Shown, Sub() act(form)
+                                           If act IsNot Nothing Then AddHandler form.Shown, Sub() act(form)
                                            Application.Run(form)
                                        End Sub)
         ui.SetApartmentState(Threading.ApartmentState.STA)
         ui.Start()
-        Dim until As Date = Date.Now.AddMinutes(1)
-        Do Until form IsNot Nothing AndAlso form.IsHandleCreated AndAlso done(form)
+        Dim until As Date = Date.Now.AddMinutes(minutes)
+        Dim closing As Boolean = False
+        Do Until ui.Join(200)
             If Date.Now > until Then Assert.True(False, "the window did not finish; boxes: " & String.Join("|", Captions))
-            Threading.Thread.Sleep(200)
+            If Not closing AndAlso done IsNot Nothing AndAlso form IsNot Nothing AndAlso form.IsHandleCreated AndAlso done(form) Then
+                closing = True
+                Threading.Thread.Sleep(500)
+                form.Invoke(Sub() form.Close())
+            End If
         Loop
-        Threading.Thread.Sleep(500)
-        form.Invoke(Sub() form.Close())
-        ui.Join()
         Return form
     End Function
 
