@@ -29,13 +29,13 @@ Public Class dbInstall
         ElseIf s.Equals("zh-CHS") Then
             resmgr = New Resources.ResourceManager("DBInstall.Resource_zh-Hans", System.Reflection.Assembly.GetExecutingAssembly)
         ElseIf s.Equals("zh-TW") Then
-            resmgr = New Resources.ResourceManager("DBInstall.Resource_zh-Hans", System.Reflection.Assembly.GetExecutingAssembly)
+            resmgr = New Resources.ResourceManager("DBInstall.Resource_zh-Hant", System.Reflection.Assembly.GetExecutingAssembly)
         ElseIf s.Equals("zh-ST") Then
             resmgr = New Resources.ResourceManager("DBInstall.Resource_zh-Hans", System.Reflection.Assembly.GetExecutingAssembly)
         ElseIf s.Equals("zh-MO") Then
-            resmgr = New Resources.ResourceManager("DBInstall.Resource_zh-Hans", System.Reflection.Assembly.GetExecutingAssembly)
+            resmgr = New Resources.ResourceManager("DBInstall.Resource_zh-Hant", System.Reflection.Assembly.GetExecutingAssembly)
         ElseIf s.Equals("zh-HK") Then
-            resmgr = New Resources.ResourceManager("DBInstall.Resource_zh-Hans", System.Reflection.Assembly.GetExecutingAssembly)
+            resmgr = New Resources.ResourceManager("DBInstall.Resource_zh-Hant", System.Reflection.Assembly.GetExecutingAssembly)
         ElseIf s.Equals("zh-CN") Then
             resmgr = New Resources.ResourceManager("DBInstall.Resource_zh-Hans", System.Reflection.Assembly.GetExecutingAssembly)
         Else

@@ -38,21 +38,21 @@ Public Class MigrateClass
         Dim sqlfolderstring As String
 
         Dim currentculture As String = CultureInfo.CurrentCulture.ToString()
-        ' Names are compared exactly. "zh-CHT" selects the Traditional resource set, the other
-        ' listed Chinese cultures select the Simplified one, and every other culture falls back to
-        ' en-GB.
+        ' Names are compared exactly. "zh-CHT", "zh-TW", "zh-MO" and "zh-HK" select the Traditional
+        ' resource set, the other listed Chinese cultures select the Simplified one, and every other
+        ' culture falls back to en-GB.
         If currentculture.Equals("zh-CHT") Then
             resmgr = New System.Resources.ResourceManager("MigrateUtility.Resource_zh-Hant", System.Reflection.Assembly.GetExecutingAssembly())
         ElseIf currentculture.Equals("zh-CHS") Then
             resmgr = New System.Resources.ResourceManager("MigrateUtility.Resource_zh-Hans", System.Reflection.Assembly.GetExecutingAssembly())
         ElseIf currentculture.Equals("zh-TW") Then
-            resmgr = New System.Resources.ResourceManager("MigrateUtility.Resource_zh-Hans", System.Reflection.Assembly.GetExecutingAssembly())
+            resmgr = New System.Resources.ResourceManager("MigrateUtility.Resource_zh-Hant", System.Reflection.Assembly.GetExecutingAssembly())
         ElseIf currentculture.Equals("zh-ST") Then
             resmgr = New System.Resources.ResourceManager("MigrateUtility.Resource_zh-Hans", System.Reflection.Assembly.GetExecutingAssembly())
         ElseIf currentculture.Equals("zh-MO") Then
-            resmgr = New System.Resources.ResourceManager("MigrateUtility.Resource_zh-Hans", System.Reflection.Assembly.GetExecutingAssembly())
+            resmgr = New System.Resources.ResourceManager("MigrateUtility.Resource_zh-Hant", System.Reflection.Assembly.GetExecutingAssembly())
         ElseIf currentculture.Equals("zh-HK") Then
-            resmgr = New System.Resources.ResourceManager("MigrateUtility.Resource_zh-Hans", System.Reflection.Assembly.GetExecutingAssembly())
+            resmgr = New System.Resources.ResourceManager("MigrateUtility.Resource_zh-Hant", System.Reflection.Assembly.GetExecutingAssembly())
         ElseIf currentculture.Equals("zh-CN") Then
             resmgr = New System.Resources.ResourceManager("MigrateUtility.Resource_zh-Hans", System.Reflection.Assembly.GetExecutingAssembly())
         Else
@@ -84,17 +84,22 @@ Public Class MigrateClass
         ' Once the error limit is reached the database keeps its old destinations, while the files
         ' moved so far stay in their new place.
         If run.Equals(True) Then
-            Dim rows As DataRow
-            ' Find looks up by primary key, so jobname must be the key of an existing
-            ' JOBS_SCHEDULED row; otherwise rows is Nothing.
-            rows = openedby.AMDBv3DataSet.JOBS_SCHEDULED.Rows.Find(jobname)
-            rows("Job_ArchiveLocation") = newarchiveroot
-            ' Each entry was prefixed with ";", so removing the first character leaves "a;b;c".
-            ' With no archive folders the string is empty and Remove throws, so at least one
-            ' folder is required.
-            rows("Job_Destinations") = sqlfolderstring.Remove(0, 1)
-            rows.EndEdit()
-            openedby.JOBS_SCHEDULEDTableAdapter.Update(openedby.AMDBv3DataSet.JOBS_SCHEDULED)
+            ' A job row that is gone or an update that fails is logged and counted as an error, so
+            ' the log is still closed and the result box says that errors occurred.
+            Try
+                Dim rows As DataRow
+                ' Find looks up by primary key, so jobname must be the key of an existing
+                ' JOBS_SCHEDULED row; otherwise rows is Nothing.
+                rows = openedby.AMDBv3DataSet.JOBS_SCHEDULED.Rows.Find(jobname)
+                rows("Job_ArchiveLocation") = newarchiveroot
+                ' Each entry was prefixed with ";", so removing the first character leaves "a;b;c".
+                rows("Job_Destinations") = sqlfolderstring.Remove(0, 1)
+                rows.EndEdit()
+                openedby.JOBS_SCHEDULEDTableAdapter.Update(openedby.AMDBv3DataSet.JOBS_SCHEDULED)
+            Catch ex As Exception
+                errorcount = errorcount + 1
+                writelog(ex.Message)
+            End Try
         End If
 
         ' run is False only after the error limit was reached, and this first branch takes every

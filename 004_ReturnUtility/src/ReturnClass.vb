@@ -26,21 +26,21 @@ Public Class ReturnClass
     ''' </summary>
     Public Sub startjob()
         Dim iscan As Integer
-        ' Culture names are matched exactly. zh-CHT uses the Hant resources, the other listed
-        ' Chinese cultures use Hans, and any other culture falls back to en-GB.
+        ' Culture names are matched exactly. zh-CHT, zh-TW, zh-MO and zh-HK use the Hant resources,
+        ' the other listed Chinese cultures use Hans, and any other culture falls back to en-GB.
         Select Case Globalization.CultureInfo.CurrentCulture.ToString
             Case Is = "zh-CHT"
                 resmgr = New Resources.ResourceManager("ReturnUtility.Resource_zh-Hant", System.Reflection.Assembly.GetExecutingAssembly())
             Case Is = "zh-CHS"
                 resmgr = New Resources.ResourceManager("ReturnUtility.Resource_zh-Hans", System.Reflection.Assembly.GetExecutingAssembly())
             Case Is = "zh-TW"
-                resmgr = New Resources.ResourceManager("ReturnUtility.Resource_zh-Hans", System.Reflection.Assembly.GetExecutingAssembly())
+                resmgr = New Resources.ResourceManager("ReturnUtility.Resource_zh-Hant", System.Reflection.Assembly.GetExecutingAssembly())
             Case Is = "zh-ST"
                 resmgr = New Resources.ResourceManager("ReturnUtility.Resource_zh-Hans", System.Reflection.Assembly.GetExecutingAssembly())
             Case Is = "zh-MO"
-                resmgr = New Resources.ResourceManager("ReturnUtility.Resource_zh-Hans", System.Reflection.Assembly.GetExecutingAssembly())
+                resmgr = New Resources.ResourceManager("ReturnUtility.Resource_zh-Hant", System.Reflection.Assembly.GetExecutingAssembly())
             Case Is = "zh-HK"
-                resmgr = New Resources.ResourceManager("ReturnUtility.Resource_zh-Hans", System.Reflection.Assembly.GetExecutingAssembly())
+                resmgr = New Resources.ResourceManager("ReturnUtility.Resource_zh-Hant", System.Reflection.Assembly.GetExecutingAssembly())
             Case Is = "zh-CN"
                 resmgr = New Resources.ResourceManager("ReturnUtility.Resource_zh-Hans", System.Reflection.Assembly.GetExecutingAssembly())
             Case Else
