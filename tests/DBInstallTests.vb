@@ -15,7 +15,10 @@ Public Class DBInstallTests
             Assert.Equal(11, form.installobj.Progress)
             Assert.Equal(2, SqlServer.Execute("master", "SELECT name FROM databases").Rows.Count)
             Dim members = SqlServer.Execute("master", "SELECT login FROM srvrolemembers WHERE role = 'sysadmin' ORDER BY login").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)))
-            Assert.Equal({"BUILTIN\Administrators", "BUILTIN\Users", "NT AUTHORITY\Authenticated Users"}, members)
+            Assert.Equal({"BUILTIN\Administrators"}, members)
+            ' Users and Authenticated Users get read and write access to AMDBv3, and no server role.
+            Dim dbRoles = SqlServer.Execute("master", "SELECT db || ' ' || role || ' ' || member FROM dbrolemembers ORDER BY member, role").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)))
+            Assert.Equal({"AMDBv3 db_datareader BUILTIN\Users", "AMDBv3 db_datawriter BUILTIN\Users", "AMDBv3 db_datareader NT AUTHORITY\Authenticated Users", "AMDBv3 db_datawriter NT AUTHORITY\Authenticated Users"}, dbRoles)
             ' The default connection string reads the attached tables.
             Assert.Equal(0, SqlServer.Execute("AMDBv3", "SELECT * FROM JOBS_SCHEDULED").Rows.Count)
             Assert.Equal(4, SqlServer.Execute("AMDBv3REPORTING", "SELECT * FROM dbo._ACTIONS").Columns.Count)

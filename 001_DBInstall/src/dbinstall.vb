@@ -43,11 +43,11 @@ Public Class dbInstall
         End If
 
         status = resmgr.GetString("String6")
+        Dim sQlCon1 As New SqlConnection("Data Source=.\SQLEXPRESS;Initial Catalog=master;Integrated Security=True")
         Try
             Dim connected As Boolean = False
             Dim connected2 As Boolean = False
 
-            Dim sQlCon1 As New SqlConnection("Data Source=.\SQLEXPRESS;Initial Catalog=master;Integrated Security=True")
             Try
                 sQlCon1.Open()
                 sQlCon1.Close()
@@ -120,10 +120,12 @@ Public Class dbInstall
                 End Try
                 Progress = 6
                 Try
-                    'Crate an users principal using the built-in users sid.
+                    'Give the users principal read and write access to AMDBv3, and no server role.
                     sidstring = "S-1-5-32-545"
                     accname = New SecurityIdentifier(sidstring).Translate(GetType(NTAccount)).ToString
-                    sqlComAMDECO.CommandText = "sp_addsrvrolemember N'" + accname.Replace("'", "''") + "', N'sysadmin'"
+                    sqlComAMDECO.Parameters.Clear()
+                    sqlComAMDECO.Parameters.AddWithValue("@login", accname)
+                    sqlComAMDECO.CommandText = "USE [AMDBv3]; CREATE USER [" + accname.Replace("]", "]]") + "] FOR LOGIN [" + accname.Replace("]", "]]") + "]; EXEC sp_addrolemember N'db_datareader', @login; EXEC sp_addrolemember N'db_datawriter', @login"
                     sqlComAMDECO.ExecuteNonQuery()
                 Catch ex As Exception
 
@@ -140,10 +142,12 @@ Public Class dbInstall
                 End Try
                 Progress = 8
                 Try
-                    'Crate an users principal using the built-in users sid.
+                    'Give the authenticated users principal read and write access to AMDBv3, and no server role.
                     sidstring = "S-1-5-11" 'authenticated users 
                     accname = New SecurityIdentifier(sidstring).Translate(GetType(NTAccount)).ToString
-                    sqlComAMDECO.CommandText = "sp_addsrvrolemember N'" + accname.Replace("'", "''") + "', N'sysadmin'"
+                    sqlComAMDECO.Parameters.Clear()
+                    sqlComAMDECO.Parameters.AddWithValue("@login", accname)
+                    sqlComAMDECO.CommandText = "USE [AMDBv3]; CREATE USER [" + accname.Replace("]", "]]") + "] FOR LOGIN [" + accname.Replace("]", "]]") + "]; EXEC sp_addrolemember N'db_datareader', @login; EXEC sp_addrolemember N'db_datawriter', @login"
                     sqlComAMDECO.ExecuteNonQuery()
                 Catch ex As Exception
 
@@ -175,6 +179,8 @@ Public Class dbInstall
             End If
         Catch ex As Exception
             MessageBox.Show(resmgr.GetString("String3"), resmgr.GetString("String4"), MessageBoxButtons.OK)
+        Finally
+            sQlCon1.Close()
         End Try
         status = resmgr.GetString("String5")
         Threading.Thread.Sleep(5000)

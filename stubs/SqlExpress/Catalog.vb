@@ -43,7 +43,9 @@ Public Class Catalog
         Using c As SqliteConnection = Connect(masterFile)
             Run(c, "CREATE TABLE IF NOT EXISTS databases (name TEXT PRIMARY KEY COLLATE NOCASE, path TEXT NOT NULL);" &
                    "CREATE TABLE IF NOT EXISTS logins (name TEXT PRIMARY KEY COLLATE NOCASE, windows INTEGER, password TEXT, default_db TEXT);" &
-                   "CREATE TABLE IF NOT EXISTS srvrolemembers (role TEXT COLLATE NOCASE, login TEXT COLLATE NOCASE, PRIMARY KEY (role, login))")
+                   "CREATE TABLE IF NOT EXISTS srvrolemembers (role TEXT COLLATE NOCASE, login TEXT COLLATE NOCASE, PRIMARY KEY (role, login));" &
+                   "CREATE TABLE IF NOT EXISTS dbusers (db TEXT COLLATE NOCASE, name TEXT COLLATE NOCASE, login TEXT COLLATE NOCASE, PRIMARY KEY (db, name));" &
+                   "CREATE TABLE IF NOT EXISTS dbrolemembers (db TEXT COLLATE NOCASE, role TEXT COLLATE NOCASE, member TEXT COLLATE NOCASE, PRIMARY KEY (db, role, member))")
         End Using
         Dim sa As String = Environment.GetEnvironmentVariable("SQLEXPRESS_SA_PASSWORD")
         If Not String.IsNullOrEmpty(sa) Then
@@ -203,6 +205,37 @@ Public Class Catalog
                         Throw New SqlError(15007, "'" & name & "' is not a valid login or you do not have permission.")
                     End If
                     Run(c, "INSERT OR IGNORE INTO srvrolemembers VALUES (@r, @n)", "r", role, "n", name)
+                End Using
+            End SyncLock
+            Return result
+        End If
+        m = Regex.Match(sql, "^\s*CREATE\s+USER\s+\[((?:[^\]]|\]\])+)\]\s+FOR\s+LOGIN\s+\[((?:[^\]]|\]\])+)\]\s*$", RegexOptions.IgnoreCase)
+        If m.Success Then
+            Dim name As String = m.Groups(1).Value.Replace("]]", "]")
+            Dim loginName As String = m.Groups(2).Value.Replace("]]", "]")
+            SyncLock gate
+                Using c As SqliteConnection = Connect(masterFile)
+                    If CLng(Scalar(c, "SELECT count(*) FROM logins WHERE name = @n", "n", loginName)) = 0 Then
+                        Throw New SqlError(15007, "'" & loginName & "' is not a valid login or you do not have permission.")
+                    End If
+                    If CLng(Scalar(c, "SELECT count(*) FROM dbusers WHERE db = @d AND name = @n", "d", db.Name, "n", name)) > 0 Then
+                        Throw New SqlError(15023, "User, group, or role '" & name & "' already exists in the current database.")
+                    End If
+                    Run(c, "INSERT INTO dbusers VALUES (@d, @n, @l)", "d", db.Name, "n", name, "l", loginName)
+                End Using
+            End SyncLock
+            Return result
+        End If
+        m = Regex.Match(sql, "^\s*(EXEC(UTE)?\s+)?sp_addrolemember\s+(N?'(?:[^']|'')*'|@\w+)\s*,\s*(N?'(?:[^']|'')*'|@\w+)\s*$", RegexOptions.IgnoreCase)
+        If m.Success Then
+            Dim role As String = ArgValue(m.Groups(3).Value, pars)
+            Dim name As String = ArgValue(m.Groups(4).Value, pars)
+            SyncLock gate
+                Using c As SqliteConnection = Connect(masterFile)
+                    If CLng(Scalar(c, "SELECT count(*) FROM dbusers WHERE db = @d AND name = @n", "d", db.Name, "n", name)) = 0 Then
+                        Throw New SqlError(15410, "User or role '" & name & "' does not exist in this database.")
+                    End If
+                    Run(c, "INSERT OR IGNORE INTO dbrolemembers VALUES (@d, @r, @n)", "d", db.Name, "r", role, "n", name)
                 End Using
             End SyncLock
             Return result

@@ -1,7 +1,8 @@
 ' Stand-in for the local SQL Server Express instance ".\SQLEXPRESS", which cannot be had here.
 ' It answers SSRP on UDP 1434 for the instance SQLEXPRESS and speaks TDS 7.4 on its TCP port; each
 ' attached database is the SQLite file that sp_attach_db names as its .mdf, and master.db in the data
-' folder keeps the attached databases, the logins and the server role members.
+' folder keeps the attached databases, the logins, the server role members, and each database's users
+' and their role members.
 ' Settings: --port N (TCP port, 1433), --data DIR (data folder, ./data), --keytab FILE (the service key
 ' that checks integrated logins). "--make-mdf SCRIPT.sql FILE.mdf" makes a database file from a schema script.
 Imports System.Net
