@@ -61,9 +61,17 @@ Public Class AMReportServiceTests
                 entry & "C:\data\b.txt<br>", entry & "2026-12-01 10:00:00<br>", "Job Complete<br>"}))
             Jobs.Write(server.InstallFolder & "/logs/b.log", "Starting Job: nightly<br>" & vbCrLf & "Job Complete<br>")
             Jobs.Write(server.InstallFolder & "/logs/c.log", "Starting Job: weekly<br>" & vbCrLf & "Job Complete<br>")
-            Dim service As Service1 = Start(server, "30")
-            WaitFor(Function() Rows("SELECT * FROM _ACTIONS").Count > 0 AndAlso Not service.threadrunning AndAlso service.jobstoupdate.Count = 0)
-            Halt(service)
+            ' A log that its job has only just created is empty, and a debug value may be stored as a number.
+            Jobs.Write(server.InstallFolder & "/logs/0.log", "")
+            Microsoft.Win32.Registry.SetValue(SqlServer.Key, "debug", 1)
+            Try
+                Dim service As Service1 = Start(server, "30")
+                Assert.True(service.debug)
+                WaitFor(Function() Rows("SELECT * FROM _ACTIONS").Count > 0 AndAlso Not service.threadrunning AndAlso service.jobstoupdate.Count = 0)
+                Halt(service)
+            Finally
+                Microsoft.Win32.Registry.SetValue(SqlServer.Key, "debug", "False")
+            End Try
             Dim jobRows = Rows("SELECT _ID, _JOBNAME, _SCHEDULED FROM _JOBS ORDER BY _JOBNAME")
             Assert.Equal(2, jobRows.Count)
             Assert.Equal({"nightly", True}, {jobRows(0)(1), jobRows(0)(2)})

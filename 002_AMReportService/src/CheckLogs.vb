@@ -3,10 +3,10 @@ Public Class CheckLogs
 
     Public openedby As Service1
     ''' <summary>
-    ''' This is read once per instance. The default "False" applies when the value is absent. Text
-    ''' other than True or False makes Parse throw.
+    ''' This is read once per instance. The default "False" applies when the value is absent, and a
+    ''' missing key gives False. A number counts as True unless it is 0.
     ''' </summary>
-    Public debug As Boolean = Boolean.Parse(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\LansaVik\AMV3", "debug", "False"))
+    Public debug As Boolean = CBool(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\LansaVik\AMV3", "debug", "False"))
     Dim log As New System.Diagnostics.EventLog("Application", ".", "ArchiveManagerReportingService")
 
     ''' <summary>
@@ -27,51 +27,49 @@ Public Class CheckLogs
             Dim jobname As String = ""
             For Each lcfile As String In lcfiles
 
-                Dim sr1 As New StreamReader(lcfile)
+                Using sr1 As New StreamReader(lcfile)
 
-                If debug.Equals(True) Then
-                    log.WriteEntry("2", EventLogEntryType.Information, 2)
-                End If
-                ' An empty file gives Nothing here, and IndexOf then throws, so Go stops through
-                ' its outer Catch.
-                lcline = sr1.ReadLine
-
-                ' Zero means the line starts with the marker, and 14 is its length. For example,
-                ' "Starting Job: Nightly<br>" gives "Nightly".
-                Dim i As Integer = lcline.IndexOf("Starting Job: ")
-                If i.Equals(0) Then
-                    jobname = lcline.Remove(0, 14)
-                    jobname = jobname.Replace("<br>", "")
                     If debug.Equals(True) Then
-                        log.WriteEntry("3", EventLogEntryType.Information, 2)
+                        log.WriteEntry("2", EventLogEntryType.Information, 2)
                     End If
-                    found = False
-                    For Each dr As DataRow In openedby.AmdBv3ReportingDataSet._JOBS.Rows
-                        If dr(1).ToString.Equals(jobname) Then
-                            found = True
+                    ' An empty file gives an empty line, which names no job.
+                    lcline = If(sr1.ReadLine, "")
+
+                    ' Zero means the line starts with the marker, and 14 is its length. For example,
+                    ' "Starting Job: Nightly<br>" gives "Nightly".
+                    Dim i As Integer = lcline.IndexOf("Starting Job: ")
+                    If i.Equals(0) Then
+                        jobname = lcline.Remove(0, 14)
+                        jobname = jobname.Replace("<br>", "")
+                        If debug.Equals(True) Then
+                            log.WriteEntry("3", EventLogEntryType.Information, 2)
                         End If
-                    Next
-                    If debug.Equals(True) Then
-                        log.WriteEntry("4", EventLogEntryType.Information, 2)
-                    End If
-                    If Not found Then
-                        ' Several logs can name the same job. This list makes sure only one new
-                        ' JOBS row is added per name.
-                        For Each str As String In running_jobs
-                            If str = jobname Then
+                        found = False
+                        For Each dr As DataRow In openedby.AmdBv3ReportingDataSet._JOBS.Rows
+                            If dr(1).ToString.Equals(jobname) Then
                                 found = True
                             End If
                         Next
+                        If debug.Equals(True) Then
+                            log.WriteEntry("4", EventLogEntryType.Information, 2)
+                        End If
                         If Not found Then
-                            running_jobs.Add(jobname)
+                            ' Several logs can name the same job. This list makes sure only one new
+                            ' JOBS row is added per name.
+                            For Each str As String In running_jobs
+                                If str = jobname Then
+                                    found = True
+                                End If
+                            Next
+                            If Not found Then
+                                running_jobs.Add(jobname)
+                            End If
+                        End If
+                        If debug.Equals(True) Then
+                            log.WriteEntry("5", EventLogEntryType.Information, 2)
                         End If
                     End If
-                    If debug.Equals(True) Then
-                        log.WriteEntry("5", EventLogEntryType.Information, 2)
-                    End If
-                End If
-                sr1.Close()
-                sr1.Dispose()
+                End Using
             Next
             For Each str As String In running_jobs
                 ' Becomes True when the name appears in JOBS_SCHEDULED. This value goes into
@@ -119,91 +117,90 @@ Public Class CheckLogs
                     log.WriteEntry("9", EventLogEntryType.Information, 2)
                 End If
                 lcline = ""
-                Dim sr1 As New StreamReader(lcfile)
-                lcline = sr1.ReadLine
-                If debug.Equals(True) Then
-                    log.WriteEntry("10", EventLogEntryType.Information, 2)
-                End If
-                ' A log holding only its first line is skipped. When nothing matches, jobrow stays
-                ' Nothing, so no file of this log is processed.
-                If Not sr1.EndOfStream And lcline.IndexOf("Starting Job: ").Equals(0) Then
+                Using sr1 As New StreamReader(lcfile)
+                    lcline = If(sr1.ReadLine, "")
                     If debug.Equals(True) Then
-                        log.WriteEntry("11", EventLogEntryType.Information, 2)
+                        log.WriteEntry("10", EventLogEntryType.Information, 2)
                     End If
-                    jobname = lcline.Remove(0, 14)
-                    jobname = jobname.Replace("<br>", "")
-                    If debug.Equals(True) Then
-                        log.WriteEntry("12", EventLogEntryType.Information, 2)
-                    End If
-                    ' If several rows share the name, the last one wins.
-                    For Each dr As DataRow In openedby.AmdBv3ReportingDataSet._JOBS.Rows
-                        If dr(1).ToString.Equals(jobname) Then
-                            jobrow = dr
-                            If debug.Equals(True) Then
-                                log.WriteEntry(dr(2), EventLogEntryType.Information, 2)
-                            End If
-                            
-                            ' A failed date conversion is only logged and does not skip the job.
-                            Try
-                                Dim d As Date = CDate(dr(2))
-
-                            Catch a As Exception
-
-                                log.WriteEntry(a.Message, EventLogEntryType.Information, 3)
-                            End Try
-                        End If
-                    Next
-                End If
-
-                If debug.Equals(True) Then
-                    log.WriteEntry("13", EventLogEntryType.Information, 2)
-                End If
-                jobrunning = False
-                ' Jobs listed in JOBS_RUNNING are left alone because their log may still grow.
-                ' They are picked up on a later scan once they finish.
-                For Each dr As DataRow In openedby.AmdBv3DataSet.JOBS_RUNNING.Rows
-                    If dr(0).ToString.Equals(jobname) Then
-                        jobrunning = True
-                    End If
-                Next
-                If debug.Equals(True) Then
-                    log.WriteEntry("14", EventLogEntryType.Information, 2)
-                End If
-                If Not jobrunning AndAlso jobrow IsNot Nothing Then
-                     
-
-                    If jobrow(2) < fInfo.LastWriteTime Then
-
+                    ' A log holding only its first line is skipped. When nothing matches, jobrow stays
+                    ' Nothing, so no file of this log is processed.
+                    If Not sr1.EndOfStream And lcline.IndexOf("Starting Job: ").Equals(0) Then
                         If debug.Equals(True) Then
-                            log.WriteEntry("15", EventLogEntryType.Information, 2)
+                            log.WriteEntry("11", EventLogEntryType.Information, 2)
                         End If
-                        foundjob = False
-                        For Each dr As DataRow In openedby.AmdBv3DataSet.JOBS_RUNNING.Rows
-                            If dr(0).ToString.Equals(jobname) Then
+                        jobname = lcline.Remove(0, 14)
+                        jobname = jobname.Replace("<br>", "")
+                        If debug.Equals(True) Then
+                            log.WriteEntry("12", EventLogEntryType.Information, 2)
+                        End If
+                        ' If several rows share the name, the last one wins.
+                        For Each dr As DataRow In openedby.AmdBv3ReportingDataSet._JOBS.Rows
+                            If dr(1).ToString.Equals(jobname) Then
+                                jobrow = dr
                                 If debug.Equals(True) Then
-                                    log.WriteEntry("16", EventLogEntryType.Information, 2)
+                                    log.WriteEntry(dr(2), EventLogEntryType.Information, 2)
                                 End If
-                                foundjob = True
+                            
+                                ' A failed date conversion is only logged and does not skip the job.
+                                Try
+                                    Dim d As Date = CDate(dr(2))
+
+                                Catch a As Exception
+
+                                    log.WriteEntry(a.Message, EventLogEntryType.Information, 3)
+                                End Try
                             End If
                         Next
-                        If Not foundjob Then
+                    End If
+
+                    If debug.Equals(True) Then
+                        log.WriteEntry("13", EventLogEntryType.Information, 2)
+                    End If
+                    jobrunning = False
+                    ' Jobs listed in JOBS_RUNNING are left alone because their log may still grow.
+                    ' They are picked up on a later scan once they finish.
+                    For Each dr As DataRow In openedby.AmdBv3DataSet.JOBS_RUNNING.Rows
+                        If dr(0).ToString.Equals(jobname) Then
+                            jobrunning = True
+                        End If
+                    Next
+                    If debug.Equals(True) Then
+                        log.WriteEntry("14", EventLogEntryType.Information, 2)
+                    End If
+                    If Not jobrunning AndAlso jobrow IsNot Nothing Then
+                     
+
+                        If jobrow(2) < fInfo.LastWriteTime Then
+
                             If debug.Equals(True) Then
-                                log.WriteEntry("17", EventLogEntryType.Information, 2)
+                                log.WriteEntry("15", EventLogEntryType.Information, 2)
                             End If
-                            ' jobstoupdate receives the job ID from column 0, while process_log
-                            ' looks the job up again by name.
-                            openedby.jobstoupdate.Add(jobrow(0))
-                            process_log(lcfile, jobrow(1))
-                            If debug.Equals(True) Then
-                                log.WriteEntry("18", EventLogEntryType.Information, 2)
+                            foundjob = False
+                            For Each dr As DataRow In openedby.AmdBv3DataSet.JOBS_RUNNING.Rows
+                                If dr(0).ToString.Equals(jobname) Then
+                                    If debug.Equals(True) Then
+                                        log.WriteEntry("16", EventLogEntryType.Information, 2)
+                                    End If
+                                    foundjob = True
+                                End If
+                            Next
+                            If Not foundjob Then
+                                If debug.Equals(True) Then
+                                    log.WriteEntry("17", EventLogEntryType.Information, 2)
+                                End If
+                                ' jobstoupdate receives the job ID from column 0, while process_log
+                                ' looks the job up again by name.
+                                openedby.jobstoupdate.Add(jobrow(0))
+                                process_log(lcfile, jobrow(1))
+                                If debug.Equals(True) Then
+                                    log.WriteEntry("18", EventLogEntryType.Information, 2)
+                                End If
                             End If
                         End If
-                    End If
                     
-                End If
+                    End If
 
-                sr1.Close()
-                sr1.Dispose()
+                End Using
             Next
             If debug.Equals(True) Then
                 log.WriteEntry("19", EventLogEntryType.Information, 2)
@@ -219,163 +216,162 @@ Public Class CheckLogs
     End Sub
 
     Private Sub process_log(ByVal filename As String, ByVal jobname As String)
-        Dim sr1 As New StreamReader(filename)
-        Dim jobid As Integer = 0
-        Dim lcline As String = ""
-        Dim filepath As String = ""
-        Dim starttime As Date = My.Computer.Clock.LocalTime
-        Dim endtime As Date = My.Computer.Clock.LocalTime
-        Dim lastwrite As Date = My.Computer.Clock.LocalTime
-        Dim filesize As Long = 0
-        Dim sha1 As String = ""
-        Dim found As Boolean = False
-        Dim foundfile As Boolean = False
-        Dim foundaction As Boolean = False
-        Dim foundoldfile As Boolean = False
-        Dim filemissing As Boolean = False
-        Dim fileexists As Boolean = False
-        Dim nextline As String = ""
-        Dim ok As Boolean = True
-        Dim i As Integer = 0
-        ' jobid stays 0 when no JOBS row has this name.
-        For Each dr As DataRow In openedby.AmdBv3ReportingDataSet._JOBS.Rows
-            If dr(1).ToString.Equals(jobname) Then
-                jobid = dr(0)
-                Dim jobrow As DataRow = dr
+        Using sr1 As New StreamReader(filename)
+            Dim jobid As Integer = 0
+            Dim lcline As String = ""
+            Dim filepath As String = ""
+            Dim starttime As Date = My.Computer.Clock.LocalTime
+            Dim endtime As Date = My.Computer.Clock.LocalTime
+            Dim lastwrite As Date = My.Computer.Clock.LocalTime
+            Dim filesize As Long = 0
+            Dim sha1 As String = ""
+            Dim found As Boolean = False
+            Dim foundfile As Boolean = False
+            Dim foundaction As Boolean = False
+            Dim foundoldfile As Boolean = False
+            Dim filemissing As Boolean = False
+            Dim fileexists As Boolean = False
+            Dim nextline As String = ""
+            Dim ok As Boolean = True
+            Dim i As Integer = 0
+            ' jobid stays 0 when no JOBS row has this name.
+            For Each dr As DataRow In openedby.AmdBv3ReportingDataSet._JOBS.Rows
+                If dr(1).ToString.Equals(jobname) Then
+                    jobid = dr(0)
+                    Dim jobrow As DataRow = dr
                 
-            End If
-        Next
-        While Not sr1.EndOfStream
-            lcline = sr1.ReadLine
+                End If
+            Next
+            While Not sr1.EndOfStream
+                lcline = sr1.ReadLine
 
 
-            If lcline.IndexOf("Information - Archiving File :- ").Equals(0) Then
-                filepath = lcline.Replace("Information - Archiving File :- ", "")
-                filepath = filepath.Replace("<br>", "")
-                ok = True
+                If lcline.IndexOf("Information - Archiving File :- ").Equals(0) Then
+                    filepath = lcline.Replace("Information - Archiving File :- ", "")
+                    filepath = filepath.Replace("<br>", "")
+                    ok = True
 
-                ' Each archived file takes six lines in a row, all with this prefix: path, start
-                ' time, end time, last write time, size and hash. If any of the next five lines
-                ' lacks the prefix, the entry is dropped. The line that failed is already
-                ' consumed, so it is never checked as the start of a new entry.
-                If Not sr1.EndOfStream Then
-                    nextline = sr1.ReadLine
-                    i = nextline.IndexOf("Information - Archiving File :- ")
-                    If i.Equals(0) Then
-                        nextline = nextline.Replace("Information - Archiving File :- ", "")
-                        nextline = nextline.Replace("<br>", "")
-                        Try
-                            ' On a parse failure the value from the previous entry, or the call's
-                            ' start time, is kept, and the row is still stored.
-                            starttime = Date.Parse(nextline)
-                        Catch a As Exception
-                            log.WriteEntry(a.Message, EventLogEntryType.Information, 4)
-                        End Try
+                    ' Each archived file takes six lines in a row, all with this prefix: path, start
+                    ' time, end time, last write time, size and hash. If any of the next five lines
+                    ' lacks the prefix, the entry is dropped. The line that failed is already
+                    ' consumed, so it is never checked as the start of a new entry.
+                    If Not sr1.EndOfStream Then
+                        nextline = sr1.ReadLine
+                        i = nextline.IndexOf("Information - Archiving File :- ")
+                        If i.Equals(0) Then
+                            nextline = nextline.Replace("Information - Archiving File :- ", "")
+                            nextline = nextline.Replace("<br>", "")
+                            Try
+                                ' On a parse failure the value from the previous entry, or the call's
+                                ' start time, is kept, and the row is still stored.
+                                starttime = Date.Parse(nextline)
+                            Catch a As Exception
+                                log.WriteEntry(a.Message, EventLogEntryType.Information, 4)
+                            End Try
+
+                        Else
+                            ok = False
+                        End If
 
                     Else
                         ok = False
                     End If
-
-                Else
-                    ok = False
-                End If
-                nextline = ""
-                If Not sr1.EndOfStream And ok Then
-                    nextline = sr1.ReadLine
-                    i = nextline.IndexOf("Information - Archiving File :- ")
-                    If i.Equals(0) Then
-                        nextline = nextline.Replace("Information - Archiving File :- ", "")
-                        nextline = nextline.Replace("<br>", "")
-                        Try
-                            endtime = Date.Parse(nextline)
-                        Catch a As Exception
-                            log.WriteEntry(a.Message, EventLogEntryType.Information, 5)
-                        End Try
+                    nextline = ""
+                    If Not sr1.EndOfStream And ok Then
+                        nextline = sr1.ReadLine
+                        i = nextline.IndexOf("Information - Archiving File :- ")
+                        If i.Equals(0) Then
+                            nextline = nextline.Replace("Information - Archiving File :- ", "")
+                            nextline = nextline.Replace("<br>", "")
+                            Try
+                                endtime = Date.Parse(nextline)
+                            Catch a As Exception
+                                log.WriteEntry(a.Message, EventLogEntryType.Information, 5)
+                            End Try
+                        Else
+                            ok = False
+                        End If
                     Else
                         ok = False
                     End If
-                Else
-                    ok = False
-                End If
-                nextline = ""
-                If Not sr1.EndOfStream And ok Then
-                    nextline = sr1.ReadLine
-                    i = nextline.IndexOf("Information - Archiving File :- ")
-                    If i.Equals(0) Then
-                        nextline = nextline.Replace("Information - Archiving File :- ", "")
-                        nextline = nextline.Replace("<br>", "")
-                        Try
-                            lastwrite = Date.Parse(nextline)
-                        Catch a As Exception
-                            log.WriteEntry(a.Message, EventLogEntryType.Information, 6)
-                        End Try
+                    nextline = ""
+                    If Not sr1.EndOfStream And ok Then
+                        nextline = sr1.ReadLine
+                        i = nextline.IndexOf("Information - Archiving File :- ")
+                        If i.Equals(0) Then
+                            nextline = nextline.Replace("Information - Archiving File :- ", "")
+                            nextline = nextline.Replace("<br>", "")
+                            Try
+                                lastwrite = Date.Parse(nextline)
+                            Catch a As Exception
+                                log.WriteEntry(a.Message, EventLogEntryType.Information, 6)
+                            End Try
+                        Else
+                            ok = False
+                        End If
                     Else
                         ok = False
                     End If
-                Else
-                    ok = False
-                End If
-                nextline = ""
-                If Not sr1.EndOfStream And ok Then
-                    nextline = sr1.ReadLine
-                    i = nextline.IndexOf("Information - Archiving File :- ")
-                    If i.Equals(0) Then
-                        nextline = nextline.Replace("Information - Archiving File :- ", "")
-                        nextline = nextline.Replace("<br>", "")
-                        ' No Catch here. Text that is not a whole number throws out of process_log
-                        ' into the outer Catch in Go, which ends the whole scan.
-                        filesize = Long.Parse(nextline)
+                    nextline = ""
+                    If Not sr1.EndOfStream And ok Then
+                        nextline = sr1.ReadLine
+                        i = nextline.IndexOf("Information - Archiving File :- ")
+                        If i.Equals(0) Then
+                            nextline = nextline.Replace("Information - Archiving File :- ", "")
+                            nextline = nextline.Replace("<br>", "")
+                            ' No Catch here. Text that is not a whole number throws out of process_log
+                            ' into the outer Catch in Go, which ends the whole scan.
+                            filesize = Long.Parse(nextline)
+                        Else
+                            ok = False
+                        End If
                     Else
                         ok = False
                     End If
-                Else
-                    ok = False
-                End If
-                nextline = ""
-                If Not sr1.EndOfStream And ok Then
-                    nextline = sr1.ReadLine
-                    i = nextline.IndexOf("Information - Archiving File :- ")
-                    If i.Equals(0) Then
-                        nextline = nextline.Replace("Information - Archiving File :- ", "")
-                        nextline = nextline.Replace("<br>", "")
-                        sha1 = nextline
+                    nextline = ""
+                    If Not sr1.EndOfStream And ok Then
+                        nextline = sr1.ReadLine
+                        i = nextline.IndexOf("Information - Archiving File :- ")
+                        If i.Equals(0) Then
+                            nextline = nextline.Replace("Information - Archiving File :- ", "")
+                            nextline = nextline.Replace("<br>", "")
+                            sha1 = nextline
+                        Else
+                            ok = False
+                        End If
                     Else
                         ok = False
                     End If
-                Else
-                    ok = False
+                    Try
+                        If ok Then
+                            ' GetName keeps the last path segment, so "C:\data\a.txt" gives "a.txt".
+                            Dim tempfilename As String = My.Computer.FileSystem.GetName(filepath)
+
+                            Dim _FILESRow As DataRow = openedby.AmdBv3ReportingDataSet._FILES.NewRow
+                            _FILESRow(1) = jobid
+                            _FILESRow(2) = tempfilename
+                            _FILESRow(3) = filepath
+                            _FILESRow(4) = filesize
+                            _FILESRow(5) = sha1
+                            openedby.AmdBv3ReportingDataSet._FILES.Rows.Add(_FILESRow)
+
+                            ' The FILES update runs before _FILESRow(0) is read, so the action row
+                            ' gets whatever key the update leaves in column 0.
+                            openedby._FILESTableAdapter.Update(openedby.AmdBv3ReportingDataSet._FILES)
+
+                            Dim _ACTIONSRow As DataRow = openedby.AmdBv3ReportingDataSet._ACTIONS.NewRow
+                            _ACTIONSRow.Item(1) = jobid
+                            _ACTIONSRow.Item(2) = _FILESRow(0)
+                            _ACTIONSRow.Item(3) = starttime
+                            openedby.AmdBv3ReportingDataSet._ACTIONS.Rows.Add(_ACTIONSRow)
+                            openedby._ACTIONSTableAdapter.Update(openedby.AmdBv3ReportingDataSet._ACTIONS)
+                        End If
+                    Catch a As Exception
+                        log.WriteEntry(a.Message, EventLogEntryType.Information, 7)
+                    End Try
+
                 End If
-                Try
-                    If ok Then
-                        ' GetName keeps the last path segment, so "C:\data\a.txt" gives "a.txt".
-                        Dim tempfilename As String = My.Computer.FileSystem.GetName(filepath)
-
-                        Dim _FILESRow As DataRow = openedby.AmdBv3ReportingDataSet._FILES.NewRow
-                        _FILESRow(1) = jobid
-                        _FILESRow(2) = tempfilename
-                        _FILESRow(3) = filepath
-                        _FILESRow(4) = filesize
-                        _FILESRow(5) = sha1
-                        openedby.AmdBv3ReportingDataSet._FILES.Rows.Add(_FILESRow)
-
-                        ' The FILES update runs before _FILESRow(0) is read, so the action row
-                        ' gets whatever key the update leaves in column 0.
-                        openedby._FILESTableAdapter.Update(openedby.AmdBv3ReportingDataSet._FILES)
-
-                        Dim _ACTIONSRow As DataRow = openedby.AmdBv3ReportingDataSet._ACTIONS.NewRow
-                        _ACTIONSRow.Item(1) = jobid
-                        _ACTIONSRow.Item(2) = _FILESRow(0)
-                        _ACTIONSRow.Item(3) = starttime
-                        openedby.AmdBv3ReportingDataSet._ACTIONS.Rows.Add(_ACTIONSRow)
-                        openedby._ACTIONSTableAdapter.Update(openedby.AmdBv3ReportingDataSet._ACTIONS)
-                    End If
-                Catch a As Exception
-                    log.WriteEntry(a.Message, EventLogEntryType.Information, 7)
-                End Try
-
-            End If
-        End While
-        sr1.Close()
-        sr1.Dispose()
+            End While
+        End Using
     End Sub
 End Class
