@@ -25,7 +25,7 @@ Public Class ReturnClass
     ''' recursively, with one message box at the start and one at the end.
     ''' </summary>
     Public Sub startjob()
-        Dim iscan As Integer
+        Dim i As Integer
         ' Culture names are matched exactly. zh-CHT, zh-TW, zh-MO and zh-HK use the Hant resources,
         ' the other listed Chinese cultures use Hans, and any other culture falls back to en-GB.
         Select Case Globalization.CultureInfo.CurrentCulture.ToString
@@ -51,8 +51,8 @@ Public Class ReturnClass
         logfile = instloc & "\Returnlog.html"
         status = resmgr.GetString("String3")
         startlog()
-        For iscan = 0 To archivefolders.Length - 1
-            new_folder(CStr(archivefolders(iscan)), CStr(livefolders(iscan)))
+        For i = 0 To archivefolders.Length - 1
+            new_folder(CStr(archivefolders(i)), CStr(livefolders(i)))
         Next
         endlog()
         status = resmgr.GetString("String4")
@@ -63,41 +63,41 @@ Public Class ReturnClass
     ''' Returns the path unchanged when no file exists there. Otherwise it inserts "(n)" before the
     ''' last extension, with n counting up from 1 to the first free name. With report.txt and
     ''' report(1).txt present, report.txt becomes report(2).txt. Only files are checked, not folders
-    ''' of the same name. The return type is undeclared, so callers convert the result with CStr.
+    ''' of the same name.
     ''' </summary>
-    Private Function alternate_name(ByVal file As String)
-        Dim newfolder As String = ""
-        Dim trimfolder As String
-        Dim extdot As Integer = 0
-        Dim extension As String = ""
-        Dim iscan As Integer
-        Dim absfile As String = ""
-        trimfolder = IO.Path.GetDirectoryName(file)
-        iscan = 1
-        If IO.File.Exists(file) = True Then
-            absfile = IO.Path.GetFileName(file)
-            extdot = absfile.LastIndexOf(".")
+    Private Function alternate_name(ByVal filename As String) As String
+        Dim alternate As String = ""
+        Dim dirname As String
+        Dim dot As Integer = 0
+        Dim ext As String = ""
+        Dim i As Integer
+        Dim pathname As String = ""
+        dirname = IO.Path.GetDirectoryName(filename)
+        i = 1
+        If IO.File.Exists(filename) = True Then
+            pathname = IO.Path.GetFileName(filename)
+            dot = pathname.LastIndexOf(".")
             ' A name without a dot, or whose last dot is its first character, gets the suffix at
             ' the end, so .profile becomes .profile(1).
-            If extdot.Equals(-1) = False And extdot.Equals(0) = False Then
-                extension = absfile.Remove(0, extdot)
-                absfile = absfile.Remove(extdot, absfile.Length - extdot)
-                newfolder = trimfolder & "\" & absfile & "(" & iscan & ")" & extension
-                Do While IO.File.Exists(newfolder) = True
-                    iscan = iscan + 1
-                    newfolder = trimfolder & "\" & absfile & "(" & iscan & ")" & extension
+            If dot.Equals(-1) = False And dot.Equals(0) = False Then
+                ext = pathname.Remove(0, dot)
+                pathname = pathname.Remove(dot, pathname.Length - dot)
+                alternate = dirname & "\" & pathname & "(" & i & ")" & ext
+                Do While IO.File.Exists(alternate) = True
+                    i = i + 1
+                    alternate = dirname & "\" & pathname & "(" & i & ")" & ext
                 Loop
             Else
-                newfolder = trimfolder & "\" & absfile & "(" & iscan & ")"
-                Do While IO.File.Exists(newfolder) = True
-                    iscan = iscan + 1
-                    newfolder = trimfolder & "\" & absfile & "(" & iscan & ")"
+                alternate = dirname & "\" & pathname & "(" & i & ")"
+                Do While IO.File.Exists(alternate) = True
+                    i = i + 1
+                    alternate = dirname & "\" & pathname & "(" & i & ")"
                 Loop
             End If
         Else
-            newfolder = file
+            alternate = filename
         End If
-        Return newfolder
+        Return alternate
     End Function
 
     Private Sub startlog()
@@ -117,55 +117,51 @@ Public Class ReturnClass
     End Sub
 
     Private Sub new_folder(ByVal archivefolder As String, ByVal livefolder As String)
-        Dim testf As Boolean = False
-        Dim fnew As String = ""
+        Dim fileslisted As Boolean = False
+        Dim livefile As String = ""
         Dim files As String() = Nothing
         Dim dirs As String() = Nothing
         Dim remaining As String()
         Dim lnk As String = ""
 
-        Dim archtrimmed As String = ""
-        Dim filtertrimmmed As String = ""
-        Dim islastaccess As Boolean = False
-
-        archtrimmed = ""
-        filtertrimmmed = ""
+        Dim archiveprefix As String = ""
+        Dim filterprefix As String = ""
+        Dim infilter As Boolean = False
 
         ' An empty filterfolder means every folder is processed. A folder outside the filter still
         ' has its subfolders walked, and it can still be removed below when it is empty.
         If filterfolder.Equals("") = True Then
-            islastaccess = True
+            infilter = True
         Else
-            archtrimmed = archivefolder & "\"
-            filtertrimmmed = filterfolder & "\"
+            archiveprefix = archivefolder & "\"
+            filterprefix = filterfolder & "\"
             ' The trailing backslash on both sides makes this a whole-folder prefix test. A filter
             ' of C:\Arch matches C:\Arch\Docs but not C:\Archive. Case is ignored.
-            If archtrimmed.ToString.ToLower.IndexOf(filtertrimmmed.ToLower.ToLower).Equals(0) = True Then
-                islastaccess = True
+            If archiveprefix.ToLower.IndexOf(filterprefix.ToLower).Equals(0) = True Then
+                infilter = True
             End If
         End If
 
-        If islastaccess.Equals(True) = True Then
+        If infilter.Equals(True) Then
 
             currentitem = archivefolder
             ' A folder that cannot be listed is skipped without a message. PathTooLongException is
             ' treated the same as any other error.
             Try
                 files = IO.Directory.GetFiles(archivefolder)
-                testf = True
+                fileslisted = True
             Catch ex As System.IO.PathTooLongException
-                testf = False
+                fileslisted = False
             Catch ex As Exception
-                testf = False
+                fileslisted = False
             End Try
 
-            If testf.Equals(True) Then
+            If fileslisted.Equals(True) Then
                 For Each file As String In files
-                    Dim afile As IO.FileInfo
-                    Dim lfile As IO.FileInfo
-                    ' Inside this loop lfile always holds the archive file and afile the live one.
-                    ' An error not caught by an inner handler reaches the outer catch, which
-                    ' reports it and moves on to the next file.
+                    Dim liveinfo As IO.FileInfo
+                    Dim archiveinfo As IO.FileInfo
+                    ' An error not caught by an inner handler reaches the outer catch, which reports
+                    ' it and moves on to the next file.
                     Try
 
                         ' Modes 0 and 1 handle files the same way. Mode 2 also removes one folder
@@ -174,19 +170,19 @@ Public Class ReturnClass
                         ' but subfolders are still walked and empty folders are still removed.
                         Select Case migratetype
                             Case Is = 0
-                                fnew = livefolder & "\" & IO.Path.GetFileName(file)
+                                livefile = livefolder & "\" & IO.Path.GetFileName(file)
 
 
-                                If IO.File.Exists(fnew) = True Then
-                                    lfile = New IO.FileInfo(file)
-                                    afile = New IO.FileInfo(fnew)
+                                If IO.File.Exists(livefile) = True Then
+                                    archiveinfo = New IO.FileInfo(file)
+                                    liveinfo = New IO.FileInfo(livefile)
                                     ' Equal last-write time and equal length count as identical
                                     ' content; the bytes are not compared. The archive copy is
                                     ' then deleted, and the live file takes over its last-access
                                     ' time.
-                                    If afile.LastWriteTime = lfile.LastWriteTime And afile.Length = lfile.Length Then
+                                    If liveinfo.LastWriteTime = archiveinfo.LastWriteTime And liveinfo.Length = archiveinfo.Length Then
                                         Try
-                                            afile.LastAccessTime = lfile.LastAccessTime
+                                            liveinfo.LastAccessTime = archiveinfo.LastAccessTime
                                             IO.File.SetAttributes(file, IO.FileAttributes.Normal)
                                             IO.File.Delete(file)
                                         Catch ex As Exception
@@ -195,22 +191,22 @@ Public Class ReturnClass
                                         End Try
                                         Continue For
                                     End If
-                                    fnew = CStr(alternate_name(fnew))
+                                    livefile = alternate_name(livefile)
 
                                     Try
-                                        lfile = New IO.FileInfo(file)
+                                        archiveinfo = New IO.FileInfo(file)
                                         ' The target folder is derived from archive folder names
                                         ' and may not exist yet, so it is created before copying.
-                                        If IO.Directory.Exists(IO.Path.GetDirectoryName(fnew)) = False Then
-                                            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(fnew))
+                                        If IO.Directory.Exists(IO.Path.GetDirectoryName(livefile)) = False Then
+                                            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(livefile))
                                         End If
                                         ' Overwrite is False. If the chosen name has been taken by
                                         ' the time of the copy, Copy throws and the archive file
                                         ' is kept.
-                                        IO.File.Copy(file, fnew, False)
-                                        afile = New IO.FileInfo(fnew)
-                                        afile.LastAccessTime = lfile.LastAccessTime
-                                        afile.LastWriteTime = lfile.LastWriteTime
+                                        IO.File.Copy(file, livefile, False)
+                                        liveinfo = New IO.FileInfo(livefile)
+                                        liveinfo.LastAccessTime = archiveinfo.LastAccessTime
+                                        liveinfo.LastWriteTime = archiveinfo.LastWriteTime
                                         ' Attributes are reset to Normal so that a read-only
                                         ' archive file can still be deleted. The delete comes only
                                         ' after the copy and timestamp updates succeed, so any
@@ -225,14 +221,14 @@ Public Class ReturnClass
 
                                 Else
                                     Try
-                                        lfile = New IO.FileInfo(file)
-                                        If IO.Directory.Exists(IO.Path.GetDirectoryName(fnew)) = False Then
-                                            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(fnew))
+                                        archiveinfo = New IO.FileInfo(file)
+                                        If IO.Directory.Exists(IO.Path.GetDirectoryName(livefile)) = False Then
+                                            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(livefile))
                                         End If
-                                        IO.File.Copy(file, fnew, False)
-                                        afile = New IO.FileInfo(fnew)
-                                        afile.LastAccessTime = lfile.LastAccessTime
-                                        afile.LastWriteTime = lfile.LastWriteTime
+                                        IO.File.Copy(file, livefile, False)
+                                        liveinfo = New IO.FileInfo(livefile)
+                                        liveinfo.LastAccessTime = archiveinfo.LastAccessTime
+                                        liveinfo.LastWriteTime = archiveinfo.LastWriteTime
                                         IO.File.SetAttributes(file, IO.FileAttributes.Normal)
                                         IO.File.Delete(file)
                                     Catch ex As Exception
@@ -242,15 +238,15 @@ Public Class ReturnClass
                                 End If
 
                             Case Is = 1
-                                fnew = livefolder & "\" & IO.Path.GetFileName(file)
+                                livefile = livefolder & "\" & IO.Path.GetFileName(file)
 
 
-                                If IO.File.Exists(fnew) = True Then
-                                    lfile = New IO.FileInfo(file)
-                                    afile = New IO.FileInfo(fnew)
-                                    If afile.LastWriteTime = lfile.LastWriteTime And afile.Length = lfile.Length Then
+                                If IO.File.Exists(livefile) = True Then
+                                    archiveinfo = New IO.FileInfo(file)
+                                    liveinfo = New IO.FileInfo(livefile)
+                                    If liveinfo.LastWriteTime = archiveinfo.LastWriteTime And liveinfo.Length = archiveinfo.Length Then
                                         Try
-                                            afile.LastAccessTime = lfile.LastAccessTime
+                                            liveinfo.LastAccessTime = archiveinfo.LastAccessTime
                                             IO.File.SetAttributes(file, IO.FileAttributes.Normal)
                                             IO.File.Delete(file)
                                         Catch ex As Exception
@@ -260,17 +256,17 @@ Public Class ReturnClass
                                         Continue For
                                     End If
 
-                                    fnew = CStr(alternate_name(fnew))
+                                    livefile = alternate_name(livefile)
 
                                     Try
-                                        lfile = New IO.FileInfo(file)
-                                        If IO.Directory.Exists(IO.Path.GetDirectoryName(fnew)) = False Then
-                                            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(fnew))
+                                        archiveinfo = New IO.FileInfo(file)
+                                        If IO.Directory.Exists(IO.Path.GetDirectoryName(livefile)) = False Then
+                                            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(livefile))
                                         End If
-                                        IO.File.Copy(file, fnew, False)
-                                        afile = New IO.FileInfo(fnew)
-                                        afile.LastAccessTime = lfile.LastAccessTime
-                                        afile.LastWriteTime = lfile.LastWriteTime
+                                        IO.File.Copy(file, livefile, False)
+                                        liveinfo = New IO.FileInfo(livefile)
+                                        liveinfo.LastAccessTime = archiveinfo.LastAccessTime
+                                        liveinfo.LastWriteTime = archiveinfo.LastWriteTime
                                         IO.File.SetAttributes(file, IO.FileAttributes.Normal)
                                         IO.File.Delete(file)
                                     Catch ex As Exception
@@ -279,14 +275,14 @@ Public Class ReturnClass
                                     End Try
                                 Else
                                     Try
-                                        lfile = New IO.FileInfo(file)
-                                        If IO.Directory.Exists(IO.Path.GetDirectoryName(fnew)) = False Then
-                                            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(fnew))
+                                        archiveinfo = New IO.FileInfo(file)
+                                        If IO.Directory.Exists(IO.Path.GetDirectoryName(livefile)) = False Then
+                                            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(livefile))
                                         End If
-                                        IO.File.Copy(file, fnew, False)
-                                        afile = New IO.FileInfo(fnew)
-                                        afile.LastAccessTime = lfile.LastAccessTime
-                                        afile.LastWriteTime = lfile.LastWriteTime
+                                        IO.File.Copy(file, livefile, False)
+                                        liveinfo = New IO.FileInfo(livefile)
+                                        liveinfo.LastAccessTime = archiveinfo.LastAccessTime
+                                        liveinfo.LastWriteTime = archiveinfo.LastWriteTime
                                         IO.File.SetAttributes(file, IO.FileAttributes.Normal)
                                         IO.File.Delete(file)
                                     Catch ex As Exception
@@ -295,15 +291,15 @@ Public Class ReturnClass
                                     End Try
                                 End If
                             Case Is = 2
-                                fnew = livefolder & "\" & IO.Path.GetFileName(file)
+                                livefile = livefolder & "\" & IO.Path.GetFileName(file)
 
 
-                                If IO.File.Exists(fnew) = True Then
-                                    lfile = New IO.FileInfo(file)
-                                    afile = New IO.FileInfo(fnew)
-                                    If afile.LastWriteTime = lfile.LastWriteTime And afile.Length = lfile.Length Then
+                                If IO.File.Exists(livefile) = True Then
+                                    archiveinfo = New IO.FileInfo(file)
+                                    liveinfo = New IO.FileInfo(livefile)
+                                    If liveinfo.LastWriteTime = archiveinfo.LastWriteTime And liveinfo.Length = archiveinfo.Length Then
                                         Try
-                                            afile.LastAccessTime = lfile.LastAccessTime
+                                            liveinfo.LastAccessTime = archiveinfo.LastAccessTime
                                             IO.File.SetAttributes(file, IO.FileAttributes.Normal)
                                             IO.File.Delete(file)
                                         Catch ex As Exception
@@ -312,17 +308,17 @@ Public Class ReturnClass
                                         End Try
 
                                     Else
-                                        fnew = CStr(alternate_name(fnew))
+                                        livefile = alternate_name(livefile)
 
                                         Try
-                                            lfile = New IO.FileInfo(file)
-                                            If IO.Directory.Exists(IO.Path.GetDirectoryName(fnew)) = False Then
-                                                IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(fnew))
+                                            archiveinfo = New IO.FileInfo(file)
+                                            If IO.Directory.Exists(IO.Path.GetDirectoryName(livefile)) = False Then
+                                                IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(livefile))
                                             End If
-                                            IO.File.Copy(file, fnew, False)
-                                            afile = New IO.FileInfo(fnew)
-                                            afile.LastAccessTime = lfile.LastAccessTime
-                                            afile.LastWriteTime = lfile.LastWriteTime
+                                            IO.File.Copy(file, livefile, False)
+                                            liveinfo = New IO.FileInfo(livefile)
+                                            liveinfo.LastAccessTime = archiveinfo.LastAccessTime
+                                            liveinfo.LastWriteTime = archiveinfo.LastWriteTime
                                             IO.File.SetAttributes(file, IO.FileAttributes.Normal)
                                             IO.File.Delete(file)
                                         Catch ex As Exception
@@ -332,14 +328,14 @@ Public Class ReturnClass
                                     End If
                                 Else
                                     Try
-                                        lfile = New IO.FileInfo(file)
-                                        If IO.Directory.Exists(IO.Path.GetDirectoryName(fnew)) = False Then
-                                            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(fnew))
+                                        archiveinfo = New IO.FileInfo(file)
+                                        If IO.Directory.Exists(IO.Path.GetDirectoryName(livefile)) = False Then
+                                            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(livefile))
                                         End If
-                                        IO.File.Copy(file, fnew, False)
-                                        afile = New IO.FileInfo(fnew)
-                                        afile.LastAccessTime = lfile.LastAccessTime
-                                        afile.LastWriteTime = lfile.LastWriteTime
+                                        IO.File.Copy(file, livefile, False)
+                                        liveinfo = New IO.FileInfo(livefile)
+                                        liveinfo.LastAccessTime = archiveinfo.LastAccessTime
+                                        liveinfo.LastWriteTime = archiveinfo.LastWriteTime
                                         IO.File.SetAttributes(file, IO.FileAttributes.Normal)
                                         IO.File.Delete(file)
                                     Catch ex As Exception
@@ -369,15 +365,15 @@ Public Class ReturnClass
 
 
                             Case Is = 3
-                                fnew = livefolder & "\" & IO.Path.GetFileName(file)
+                                livefile = livefolder & "\" & IO.Path.GetFileName(file)
 
 
-                                If IO.File.Exists(fnew) = True Then
-                                    lfile = New IO.FileInfo(file)
-                                    afile = New IO.FileInfo(fnew)
-                                    If afile.LastWriteTime = lfile.LastWriteTime And afile.Length = lfile.Length Then
+                                If IO.File.Exists(livefile) = True Then
+                                    archiveinfo = New IO.FileInfo(file)
+                                    liveinfo = New IO.FileInfo(livefile)
+                                    If liveinfo.LastWriteTime = archiveinfo.LastWriteTime And liveinfo.Length = archiveinfo.Length Then
                                         Try
-                                            afile.LastAccessTime = lfile.LastAccessTime
+                                            liveinfo.LastAccessTime = archiveinfo.LastAccessTime
                                             IO.File.SetAttributes(file, IO.FileAttributes.Normal)
                                             IO.File.Delete(file)
                                         Catch ex As Exception
@@ -385,17 +381,17 @@ Public Class ReturnClass
                                             writelog(ex.Message)
                                         End Try
                                     Else
-                                        fnew = CStr(alternate_name(fnew))
+                                        livefile = alternate_name(livefile)
 
                                         Try
-                                            lfile = New IO.FileInfo(file)
-                                            If IO.Directory.Exists(IO.Path.GetDirectoryName(fnew)) = False Then
-                                                IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(fnew))
+                                            archiveinfo = New IO.FileInfo(file)
+                                            If IO.Directory.Exists(IO.Path.GetDirectoryName(livefile)) = False Then
+                                                IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(livefile))
                                             End If
-                                            IO.File.Copy(file, fnew, False)
-                                            afile = New IO.FileInfo(fnew)
-                                            afile.LastAccessTime = lfile.LastAccessTime
-                                            afile.LastWriteTime = lfile.LastWriteTime
+                                            IO.File.Copy(file, livefile, False)
+                                            liveinfo = New IO.FileInfo(livefile)
+                                            liveinfo.LastAccessTime = archiveinfo.LastAccessTime
+                                            liveinfo.LastWriteTime = archiveinfo.LastWriteTime
                                             IO.File.SetAttributes(file, IO.FileAttributes.Normal)
                                             IO.File.Delete(file)
                                         Catch ex As Exception
@@ -405,14 +401,14 @@ Public Class ReturnClass
                                     End If
                                 Else
                                     Try
-                                        lfile = New IO.FileInfo(file)
-                                        If IO.Directory.Exists(IO.Path.GetDirectoryName(fnew)) = False Then
-                                            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(fnew))
+                                        archiveinfo = New IO.FileInfo(file)
+                                        If IO.Directory.Exists(IO.Path.GetDirectoryName(livefile)) = False Then
+                                            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(livefile))
                                         End If
-                                        IO.File.Copy(file, fnew, False)
-                                        afile = New IO.FileInfo(fnew)
-                                        afile.LastAccessTime = lfile.LastAccessTime
-                                        afile.LastWriteTime = lfile.LastWriteTime
+                                        IO.File.Copy(file, livefile, False)
+                                        liveinfo = New IO.FileInfo(livefile)
+                                        liveinfo.LastAccessTime = archiveinfo.LastAccessTime
+                                        liveinfo.LastWriteTime = archiveinfo.LastWriteTime
                                         IO.File.SetAttributes(file, IO.FileAttributes.Normal)
                                         IO.File.Delete(file)
                                     Catch ex As Exception
@@ -438,29 +434,28 @@ Public Class ReturnClass
                                 End If
 
                             Case Is = 4
-                                fnew = livefolder & "\" & IO.Path.GetFileName(file)
-                                If IO.File.Exists(fnew) = True Then
-                                    ' 1024 is FileAttributes.ReparsePoint. Such a live entry is
-                                    ' deleted first so the archive file goes back under its own
-                                    ' name instead of a numbered one. If that delete fails, the
-                                    ' entry stays and is handled below as an ordinary existing
-                                    ' file.
-                                    If (CInt(IO.File.GetAttributes(fnew)) And 1024) = 1024 Then
+                                livefile = livefolder & "\" & IO.Path.GetFileName(file)
+                                If IO.File.Exists(livefile) = True Then
+                                    ' A reparse-point live entry is deleted first so the archive
+                                    ' file goes back under its own name instead of a numbered one.
+                                    ' If that delete fails, the entry stays and is handled below as
+                                    ' an ordinary existing file.
+                                    If (IO.File.GetAttributes(livefile) And IO.FileAttributes.ReparsePoint) = IO.FileAttributes.ReparsePoint Then
                                         Try
-                                            IO.File.SetAttributes(fnew, IO.FileAttributes.Normal)
-                                            IO.File.Delete(fnew)
+                                            IO.File.SetAttributes(livefile, IO.FileAttributes.Normal)
+                                            IO.File.Delete(livefile)
                                         Catch ex As Exception
                                             writelog(file)
                                             writelog(ex.Message)
                                         End Try
                                     End If
                                 End If
-                                If IO.File.Exists(fnew) = True Then
-                                    lfile = New IO.FileInfo(file)
-                                    afile = New IO.FileInfo(fnew)
-                                    If afile.LastWriteTime = lfile.LastWriteTime And afile.Length = lfile.Length Then
+                                If IO.File.Exists(livefile) = True Then
+                                    archiveinfo = New IO.FileInfo(file)
+                                    liveinfo = New IO.FileInfo(livefile)
+                                    If liveinfo.LastWriteTime = archiveinfo.LastWriteTime And liveinfo.Length = archiveinfo.Length Then
                                         Try
-                                            afile.LastAccessTime = lfile.LastAccessTime
+                                            liveinfo.LastAccessTime = archiveinfo.LastAccessTime
                                             IO.File.SetAttributes(file, IO.FileAttributes.Normal)
                                             IO.File.Delete(file)
                                         Catch ex As Exception
@@ -468,17 +463,17 @@ Public Class ReturnClass
                                             writelog(ex.Message)
                                         End Try
                                     Else
-                                        fnew = CStr(alternate_name(fnew))
+                                        livefile = alternate_name(livefile)
 
                                         Try
-                                            lfile = New IO.FileInfo(file)
-                                            If IO.Directory.Exists(IO.Path.GetDirectoryName(fnew)) = False Then
-                                                IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(fnew))
+                                            archiveinfo = New IO.FileInfo(file)
+                                            If IO.Directory.Exists(IO.Path.GetDirectoryName(livefile)) = False Then
+                                                IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(livefile))
                                             End If
-                                            IO.File.Copy(file, fnew, False)
-                                            afile = New IO.FileInfo(fnew)
-                                            afile.LastAccessTime = lfile.LastAccessTime
-                                            afile.LastWriteTime = lfile.LastWriteTime
+                                            IO.File.Copy(file, livefile, False)
+                                            liveinfo = New IO.FileInfo(livefile)
+                                            liveinfo.LastAccessTime = archiveinfo.LastAccessTime
+                                            liveinfo.LastWriteTime = archiveinfo.LastWriteTime
                                             IO.File.SetAttributes(file, IO.FileAttributes.Normal)
                                             IO.File.Delete(file)
                                         Catch ex As Exception
@@ -488,14 +483,14 @@ Public Class ReturnClass
                                     End If
                                 Else
                                     Try
-                                        lfile = New IO.FileInfo(file)
-                                        If IO.Directory.Exists(IO.Path.GetDirectoryName(fnew)) = False Then
-                                            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(fnew))
+                                        archiveinfo = New IO.FileInfo(file)
+                                        If IO.Directory.Exists(IO.Path.GetDirectoryName(livefile)) = False Then
+                                            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(livefile))
                                         End If
-                                        IO.File.Copy(file, fnew, False)
-                                        afile = New IO.FileInfo(fnew)
-                                        afile.LastAccessTime = lfile.LastAccessTime
-                                        afile.LastWriteTime = lfile.LastWriteTime
+                                        IO.File.Copy(file, livefile, False)
+                                        liveinfo = New IO.FileInfo(livefile)
+                                        liveinfo.LastAccessTime = archiveinfo.LastAccessTime
+                                        liveinfo.LastWriteTime = archiveinfo.LastWriteTime
                                         IO.File.SetAttributes(file, IO.FileAttributes.Normal)
                                         IO.File.Delete(file)
                                     Catch ex As Exception
@@ -517,20 +512,20 @@ Public Class ReturnClass
             currentitem = "Scanning"
         End If
         ' Everything from here runs for every folder, whether or not it matched the filter.
-        Dim testf2 As Boolean = False
+        Dim dirslisted As Boolean = False
 
 
         'Start migrating directory.
         Try
             dirs = IO.Directory.GetDirectories(archivefolder)
-            testf2 = True
+            dirslisted = True
         Catch ex As System.IO.PathTooLongException
-            testf2 = False
+            dirslisted = False
         Catch ex As Exception
-            testf2 = False
+            dirslisted = False
         End Try
 
-        If testf2.Equals(True) Then
+        If dirslisted.Equals(True) Then
             For Each dir As String In dirs
                 ' The live tree mirrors the archive tree: archive subfolder X maps to
                 ' livefolder\X, whether or not that live folder exists yet.
@@ -539,26 +534,26 @@ Public Class ReturnClass
         End If
         ' The folder is listed again after the recursion because the calls above may have emptied
         ' or deleted its subfolders.
-        testf2 = False
+        dirslisted = False
         Try
             dirs = IO.Directory.GetDirectories(archivefolder)
-            testf2 = True
+            dirslisted = True
         Catch ex As System.IO.PathTooLongException
-            testf2 = False
+            dirslisted = False
         Catch ex As Exception
-            testf2 = False
+            dirslisted = False
         End Try
         Try
             files = IO.Directory.GetFiles(archivefolder)
-            testf = True
+            fileslisted = True
         Catch ex As System.IO.PathTooLongException
-            testf = False
+            fileslisted = False
         Catch ex As Exception
-            testf = False
+            fileslisted = False
         End Try
         ' Removal needs both listings to succeed and to come back empty; a folder that cannot be
         ' listed is kept. Errors from the delete are ignored without a message.
-        If testf.Equals(True) And testf2.Equals(True) Then
+        If fileslisted.Equals(True) And dirslisted.Equals(True) Then
             If files.Length = 0 And dirs.Length = 0 Then
                 Try
                     IO.Directory.Delete(archivefolder, True)
