@@ -232,15 +232,13 @@ Public Class MigrateClass
         ' For a folder target, as in case 2, this is the parent of the new archive folder.
         shortcutfile.WorkingDirectory = IO.Path.GetDirectoryName(target)
 
-        DirectCast(shortcutfile, Shell32.IShellLinkDual2).Save(shortcut)
+        shortcutfile.Save(shortcut)
     End Sub
 
     Public Function get_shortcut_target(ByVal shortcutFilename As String)
         Dim shortcutfolder As Shell32.Folder
         Dim shelllink As Shell32.FolderItem
         Dim shortcutfile As Shell32.ShellLinkObject
-
-        Dim shell As Shell32.Shell = New Shell32.Shell()
 
         shortcutfolder = GetShell32NameSpaceFolder(IO.Path.GetDirectoryName(shortcutFilename))
         shelllink = shortcutfolder.Items().Item(IO.Path.GetFileName(shortcutFilename))
@@ -264,22 +262,22 @@ Public Class MigrateClass
     Private Function Create_Folder_StepByStep(ByVal Dest As String)
         Dim ListeDir As New ArrayList
         Dim DirNow As String = Dest
-        Dim b As Boolean = True
+        Dim created As Boolean = True
         While Not Directory.Exists(DirNow) = True
             ListeDir.Add(DirNow)
             DirNow = Path.GetDirectoryName(DirNow)
         End While
-        Dim ide As Integer = ListeDir.Count - 1
+        Dim i As Integer = ListeDir.Count - 1
         Try
-            While ide >= 0
-                Directory.CreateDirectory(ListeDir.Item(ide))
-                ide -= 1
+            While i >= 0
+                Directory.CreateDirectory(ListeDir.Item(i))
+                i -= 1
             End While
         Catch ex As Exception
-            b = False
+            created = False
             writelog("ERROR - Cannot create directory - " & Dest & " . " & ex.Message)
         End Try
-        Return b
+        Return created
     End Function
 
     ''' <summary>
@@ -292,30 +290,28 @@ Public Class MigrateClass
         Dim filearray As String()
         Dim directoryarray As String()
 
-        Dim existingshortcutname As String = ""
-        Dim existingshortcutexists As Boolean = False
         Dim archivefile As String = ""
         Dim existingshortcutpath As String = ""
         Dim targetstring As String = ""
-        Dim talink As Boolean = True
-        Dim tacreate As Boolean = True
-        Dim tadelete As Boolean = True
-        Dim talinkvalid As Boolean = True
+        Dim moved As Boolean = True
+        Dim linkcreated As Boolean = True
+        Dim linkdeleted As Boolean = True
+        Dim linkvalid As Boolean = True
 
         currentitem = archivefolder
 
-        Dim filefail As Boolean = False
+        Dim fileslisted As Boolean = False
         Try
             filearray = Directory.GetFiles(archivefolder)
-            filefail = True
+            fileslisted = True
         Catch TooLong As System.IO.PathTooLongException
             ' A too-long path only adds to errorcount here. It is not logged and does not test
             ' maxerrors.
-            filefail = False
+            fileslisted = False
             errorcount = errorcount + 1
 
         Catch ex As Exception
-            filefail = False
+            fileslisted = False
             errorcount = errorcount + 1
             writelog(ex.Message)
             If errorcount >= maxerrors Then
@@ -327,27 +323,27 @@ Public Class MigrateClass
 
         ' run is checked once per folder, so after the limit is reached the remaining files of
         ' this folder are still attempted. The recursion and cleanup below check run again.
-        If filefail.Equals(True) And run.Equals(True) Then
-            For Each Archivefile In filearray
-                tadelete = True
-                tacreate = True
-                talinkvalid = True
+        If fileslisted.Equals(True) And run.Equals(True) Then
+            For Each archivefile In filearray
+                linkdeleted = True
+                linkcreated = True
+                linkvalid = True
                 Select Case migratetype
                     Case 0
-                        targetstring = newarchivefolder & "\" & Path.GetFileName(Archivefile)
+                        targetstring = newarchivefolder & "\" & Path.GetFileName(archivefile)
                         Try
                             If Not Directory.Exists(Path.GetDirectoryName(targetstring)) Then
                                 Create_Folder_StepByStep(Path.GetDirectoryName(targetstring))
                             End If
 
-                            File.Move(Archivefile, targetstring)
+                            File.Move(archivefile, targetstring)
 
                         Catch TooLong As System.IO.PathTooLongException
-                            writelog("Warning - " & Archivefile)
+                            writelog("Warning - " & archivefile)
                             writelog(TooLong.Message)
                         Catch ex As Exception
                             errorcount = errorcount + 1
-                            writelog("Error - " & Archivefile)
+                            writelog("Error - " & archivefile)
                             writelog(ex.Message)
                             If errorcount >= maxerrors Then
                                 run = False
@@ -355,38 +351,38 @@ Public Class MigrateClass
                         End Try
 
                     Case 1
-                        targetstring = newarchivefolder & "\" & Path.GetFileName(Archivefile)
+                        targetstring = newarchivefolder & "\" & Path.GetFileName(archivefile)
                         Try
                             If Not Directory.Exists(Path.GetDirectoryName(targetstring)) Then
                                 Create_Folder_StepByStep(Path.GetDirectoryName(targetstring))
                             End If
 
-                            File.Move(Archivefile, targetstring)
+                            File.Move(archivefile, targetstring)
                         Catch TooLong As System.IO.PathTooLongException
-                            writelog("Warning - " & Archivefile)
+                            writelog("Warning - " & archivefile)
                             writelog(TooLong.Message)
                         Catch ex As Exception
                             errorcount = errorcount + 1
-                            writelog("Error - " & Archivefile)
+                            writelog("Error - " & archivefile)
                             writelog(ex.Message)
                             If errorcount >= maxerrors Then
                                 run = False
                             End If
                         End Try
                     Case 2
-                        targetstring = newarchivefolder & "\" & System.IO.Path.GetFileName(Archivefile)
+                        targetstring = newarchivefolder & "\" & System.IO.Path.GetFileName(archivefile)
                         Try
                             If Not Directory.Exists(Path.GetDirectoryName(targetstring)) Then
                                 Create_Folder_StepByStep(Path.GetDirectoryName(targetstring))
                             End If
 
-                            File.Move(Archivefile, targetstring)
+                            File.Move(archivefile, targetstring)
                         Catch TooLong As System.IO.PathTooLongException
-                            writelog("Warning - " & Archivefile)
+                            writelog("Warning - " & archivefile)
                             writelog(TooLong.Message)
                         Catch ex As Exception
                             errorcount = errorcount + 1
-                            writelog("Error - " & Archivefile)
+                            writelog("Error - " & archivefile)
                             writelog(ex.Message)
                             If errorcount >= maxerrors Then
                                 run = False
@@ -408,11 +404,11 @@ Public Class MigrateClass
                                 File.Delete(existingshortcutpath)
                                 create_shortcut(existingshortcutpath, newarchivefolder)
                             Catch TooLong As System.IO.PathTooLongException
-                                writelog("Warning - " & Archivefile)
+                                writelog("Warning - " & archivefile)
                                 writelog(TooLong.Message)
                             Catch ex As Exception
                                 errorcount = errorcount + 1
-                                writelog("Error - " & Archivefile)
+                                writelog("Error - " & archivefile)
                                 writelog(ex.Message)
                                 If errorcount >= maxerrors Then
                                     run = False
@@ -421,22 +417,22 @@ Public Class MigrateClass
                         End If
 
                     Case 3
-                        targetstring = newarchivefolder & "\" & Path.GetFileName(Archivefile)
+                        targetstring = newarchivefolder & "\" & Path.GetFileName(archivefile)
                         Try
                             If Not System.IO.Directory.Exists(Path.GetDirectoryName(targetstring)) Then
                                 Create_Folder_StepByStep(Path.GetDirectoryName(targetstring))
                             End If
 
-                            File.Move(Archivefile, targetstring)
-                            talink = True
+                            File.Move(archivefile, targetstring)
+                            moved = True
                         Catch TooLong As System.IO.PathTooLongException
-                            writelog("Warning - " & Archivefile)
+                            writelog("Warning - " & archivefile)
                             writelog(TooLong.Message)
 
                         Catch ex As Exception
                             errorcount = errorcount + 1
-                            talink = False
-                            writelog("Error - " & Archivefile)
+                            moved = False
+                            writelog("Error - " & archivefile)
                             writelog(ex.Message)
                             If errorcount >= maxerrors Then
                                 run = False
@@ -446,20 +442,20 @@ Public Class MigrateClass
 
                         ' The shortcut is rebuilt only when the file is now present at its new
                         ' location.
-                        If talink.Equals(True) And File.Exists(targetstring) Then
-                            existingshortcutpath = livefolder & "\" & Path.GetFileName(Archivefile) & ".lnk"
+                        If moved.Equals(True) And File.Exists(targetstring) Then
+                            existingshortcutpath = livefolder & "\" & Path.GetFileName(archivefile) & ".lnk"
                             If File.Exists(existingshortcutpath) Then
                                 Try
                                     File.SetAttributes(existingshortcutpath, FileAttributes.Normal)
                                     File.Delete(existingshortcutpath)
-                                    tadelete = True
+                                    linkdeleted = True
                                 Catch TooLong As System.IO.PathTooLongException
-                                    writelog("Warning - " & Archivefile)
+                                    writelog("Warning - " & archivefile)
                                     writelog(TooLong.Message)
 
                                 Catch ex As Exception
                                     errorcount = errorcount + 1
-                                    tadelete = False
+                                    linkdeleted = False
                                     writelog("Error deleting shortcut - " & existingshortcutpath)
                                     writelog(ex.Message)
                                     If errorcount >= maxerrors Then
@@ -468,20 +464,20 @@ Public Class MigrateClass
 
                                 End Try
                             Else
-                                tadelete = True
+                                linkdeleted = True
                             End If
 
                             ' A new shortcut is written only when the old one is gone. If the
                             ' delete failed, the old shortcut stays.
-                            If tadelete.Equals(True) And Not File.Exists(existingshortcutpath) Then
+                            If linkdeleted.Equals(True) And Not File.Exists(existingshortcutpath) Then
                                 Try
                                     create_shortcut(existingshortcutpath, targetstring)
                                 Catch TooLong As System.IO.PathTooLongException
-                                    writelog("Warning - " & Archivefile)
+                                    writelog("Warning - " & archivefile)
                                     writelog(TooLong.Message)
                                 Catch ex As Exception
                                     errorcount = errorcount + 1
-                                    tacreate = False
+                                    linkcreated = False
                                     writelog("Error creating shortcut - " & existingshortcutpath)
                                     writelog(ex.Message)
                                     If errorcount >= maxerrors Then
@@ -491,21 +487,21 @@ Public Class MigrateClass
                                 End Try
                             End If
 
-                            If tacreate.Equals(True) And tadelete.Equals(True) And File.Exists(existingshortcutpath) Then
+                            If linkcreated.Equals(True) And linkdeleted.Equals(True) And File.Exists(existingshortcutpath) Then
                                 Try
                                     ' The read-back target is compared ignoring case and
                                     ' surrounding spaces.
-                                    If get_shortcut_target(existingshortcutpath).ToString.ToLower.Trim.Equals(targetstring.ToLower.ToLower.Trim) Then
-                                        talinkvalid = True
+                                    If get_shortcut_target(existingshortcutpath).ToString.ToLower.Trim.Equals(targetstring.ToLower.Trim) Then
+                                        linkvalid = True
                                     Else
-                                        talinkvalid = False
+                                        linkvalid = False
                                     End If
                                 Catch TooLong As System.IO.PathTooLongException
-                                    writelog("Warning - " & Archivefile)
+                                    writelog("Warning - " & archivefile)
                                     writelog(TooLong.Message)
                                 Catch ex As Exception
                                     errorcount = errorcount + 1
-                                    talinkvalid = False
+                                    linkvalid = False
                                     writelog("Error validating shortcut - " & existingshortcutpath)
                                     writelog(ex.Message)
                                     If errorcount >= maxerrors Then
@@ -517,8 +513,8 @@ Public Class MigrateClass
                         End If
 
                     Case 4
-                        targetstring = newarchivefolder & "\" & Path.GetFileName(Archivefile)
-                        existingshortcutpath = livefolder & "\" & Path.GetFileName(Archivefile)
+                        targetstring = newarchivefolder & "\" & Path.GetFileName(archivefile)
+                        existingshortcutpath = livefolder & "\" & Path.GetFileName(archivefile)
                         ' Only a reparse point in the live folder is removed. A regular file of
                         ' the same name is left where it is.
                         If File.Exists(existingshortcutpath) AndAlso (File.GetAttributes(existingshortcutpath) And FileAttributes.ReparsePoint) = FileAttributes.ReparsePoint Then
@@ -526,7 +522,7 @@ Public Class MigrateClass
                                 File.SetAttributes(existingshortcutpath, FileAttributes.Normal)
                                 File.Delete(existingshortcutpath)
                             Catch TooLong As System.IO.PathTooLongException
-                                writelog("Warning - " & Archivefile)
+                                writelog("Warning - " & archivefile)
                                 writelog(TooLong.Message)
                             Catch ex As Exception
                                 errorcount = errorcount + 1
@@ -544,7 +540,7 @@ Public Class MigrateClass
                                 Create_Folder_StepByStep(System.IO.Path.GetDirectoryName(targetstring))
                             End If
 
-                            File.Move(Archivefile, targetstring)
+                            File.Move(archivefile, targetstring)
                             ' The link is created after the move, so it refers to a file that
                             ' exists at targetstring. Dates are copied only once the link exists,
                             ' because the call is given the link path.
@@ -552,11 +548,11 @@ Public Class MigrateClass
                             CopyTimes_symboliclink(targetstring, existingshortcutpath)
 
                         Catch TooLong As System.IO.PathTooLongException
-                            writelog("Warning - " & Archivefile)
+                            writelog("Warning - " & archivefile)
                             writelog(TooLong.Message)
                         Catch ex As Exception
                             errorcount = errorcount + 1
-                            writelog("Error - " & Archivefile)
+                            writelog("Error - " & archivefile)
                             writelog(ex.Message)
                             If errorcount >= maxerrors Then
                                 run = False
@@ -568,17 +564,17 @@ Public Class MigrateClass
             Next
 
         End If
-        Dim directoryfail As Boolean = False
+        Dim dirslisted As Boolean = False
         'Recursive calls
         Try
             directoryarray = Directory.GetDirectories(archivefolder)
-            directoryfail = True
+            dirslisted = True
         Catch TooLong As System.IO.PathTooLongException
-            directoryfail = False
+            dirslisted = False
             errorcount = errorcount + 1
 
         Catch ex As Exception
-            directoryfail = False
+            dirslisted = False
             errorcount = errorcount + 1
             writelog(ex.Message)
             If errorcount >= maxerrors Then
@@ -586,7 +582,7 @@ Public Class MigrateClass
             End If
         End Try
 
-        If directoryfail.Equals(True) And run.Equals(True) Then
+        If dirslisted.Equals(True) And run.Equals(True) Then
             For Each subfolder As String In directoryarray
                 ' Subfolders are handled before the emptiness check below, so a folder emptied
                 ' only through its children is still deleted in the same pass. The live and new
@@ -598,35 +594,35 @@ Public Class MigrateClass
         'delete existing, empty folders in archives only
 
         If run.Equals(True) Then
-            directoryfail = False
+            dirslisted = False
             Try
                 directoryarray = Directory.GetDirectories(archivefolder)
-                directoryfail = True
+                dirslisted = True
             Catch TooLong As System.IO.PathTooLongException
-                directoryfail = False
+                dirslisted = False
 
 
             Catch ex As Exception
-                directoryfail = False
+                dirslisted = False
 
             End Try
 
 
             Try
                 filearray = Directory.GetFiles(archivefolder)
-                filefail = True
+                fileslisted = True
             Catch TooLong As System.IO.PathTooLongException
-                filefail = False
+                fileslisted = False
 
 
             Catch ex As Exception
-                filefail = False
+                fileslisted = False
 
             End Try
 
             ' The folder is deleted only if both listings succeeded and both came back empty.
             ' Failures here are neither logged nor counted.
-            If filefail.Equals(True) And directoryfail.Equals(True) Then
+            If fileslisted.Equals(True) And dirslisted.Equals(True) Then
                 If filearray.Length = 0 And directoryarray.Length = 0 Then
                     Try
                         Directory.Delete(archivefolder, True)
@@ -646,13 +642,13 @@ Public Class MigrateClass
         ntfs.CreateSymLink(shortcut, target)
 
     End Sub
-    Private Sub CopyTimes_symboliclink(ByVal shortcut As String, ByVal target As String)
+    Private Sub CopyTimes_symboliclink(ByVal target As String, ByVal shortcut As String)
         Dim ntfs As New LansaVikSymLinkClass.UtilityClass
-        ntfs.CopyDates(shortcut, target)
+        ntfs.CopyDates(target, shortcut)
 
     End Sub
 
-    Private Function get_hardlink_target(ByVal filename As String)
+    Private Function get_symlink_target(ByVal filename As String)
         Dim ntfs As New LansaVikSymLinkClass.UtilityClass
         Return ntfs.GetSymlinkTarget(filename)
     End Function

@@ -44,12 +44,7 @@ Namespace Shell32
         End Property
     End Class
 
-    Public Interface IShellLinkDual2
-        Sub Save(ByVal file As Object)
-    End Interface
-
     Public Class ShellLinkObject
-        Implements IShellLinkDual2
         Public Property Path As String = ""
         Public Property Description As String = ""
         Public Property Arguments As String = ""
@@ -76,7 +71,7 @@ Namespace Shell32
             End Get
         End Property
 
-        Public Sub Save(ByVal file As Object) Implements IShellLinkDual2.Save
+        Public Sub Save(ByVal file As Object)
             IO.File.WriteAllLines(CStr(file), {"[Shortcut]", "Target=" & Path, "Description=" & Description, "Arguments=" & Arguments, "WorkingDirectory=" & WorkingDirectory})
         End Sub
     End Class
