@@ -225,12 +225,6 @@ Public Class CheckLogs
             Dim lastwrite As Date = My.Computer.Clock.LocalTime
             Dim filesize As Long = 0
             Dim sha1 As String = ""
-            Dim found As Boolean = False
-            Dim foundfile As Boolean = False
-            Dim foundaction As Boolean = False
-            Dim foundoldfile As Boolean = False
-            Dim filemissing As Boolean = False
-            Dim fileexists As Boolean = False
             Dim nextline As String = ""
             Dim ok As Boolean = True
             Dim i As Integer = 0
@@ -238,8 +232,6 @@ Public Class CheckLogs
             For Each dr As DataRow In openedby.AmdBv3ReportingDataSet._JOBS.Rows
                 If dr(1).ToString.Equals(jobname) Then
                     jobid = dr(0)
-                    Dim jobrow As DataRow = dr
-                
                 End If
             Next
             While Not sr1.EndOfStream

@@ -123,7 +123,7 @@ Public Class Service1
                     log.WriteEntry("8", EventLogEntryType.Information, 1)
                 End If
 
-                Dim runningjob As DataRow, jobstoupdate1 As Integer
+                Dim runningjob As DataRow, jobid As Integer
 
                 If jobstoupdate.Count > 0 Then
                     If debug.Equals(True) Then
@@ -132,7 +132,7 @@ Public Class Service1
 
                     ' Each ArrayList item is converted to Integer here. An item that cannot convert
                     ' throws and ends the pass.
-                    For Each jobstoupdate1 In jobstoupdate
+                    For Each jobid In jobstoupdate
                         If debug.Equals(True) Then
                             log.WriteEntry("8B", EventLogEntryType.Information, 1)
                         End If
@@ -145,7 +145,7 @@ Public Class Service1
                         End If
                         ' Find needs _JOBS to have a primary key. Ids with no matching row are
                         ' skipped, but they are still cleared below.
-                        runningjob = AMDBv3ReportingDataSet._JOBS.Rows.Find(CObj(jobstoupdate1))
+                        runningjob = AmdBv3ReportingDataSet._JOBS.Rows.Find(jobid)
                         If debug.Equals(True) Then
                             log.WriteEntry("8E", EventLogEntryType.Information, 1)
                         End If
@@ -168,7 +168,7 @@ Public Class Service1
                     Next
                     ' Update must run before the next tick's Fill, or the stamped times are discarded
                     ' unsaved.
-                    _JOBSTableAdapter.Update(AMDBv3ReportingDataSet._JOBS)
+                    _JOBSTableAdapter.Update(AmdBv3ReportingDataSet._JOBS)
                     ' This runs only after Update returns, so a failed Update leaves the ids queued
                     ' for the next tick.
                     jobstoupdate.Clear()
