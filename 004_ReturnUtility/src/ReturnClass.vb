@@ -160,8 +160,8 @@ Public Class ReturnClass
                 For Each file As String In files
                     Dim liveinfo As IO.FileInfo
                     Dim archiveinfo As IO.FileInfo
-                    ' An error not caught by an inner handler reaches the outer catch, which reports
-                    ' it and moves on to the next file.
+                    ' An error not caught by an inner handler reaches the outer catch, which
+                    ' reports it and moves on to the next file.
                     Try
 
                         ' Modes 0 and 1 handle files the same way. Mode 2 also removes one folder
